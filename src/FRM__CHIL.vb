@@ -1,0 +1,60 @@
+' Base form of every child program: the application, the menu, the company and the
+' entity plumbing that the child forms share.
+Public Class FRM__CHIL
+    Inherits System.Windows.Forms.Form
+
+    Public oApp As CLE__APP
+    Public oMenu As CLE__MENU
+    Public oScript As Object
+    Public DittaCorrente As String = ""
+    Public GctlTipoDoc As String = ""
+    Public bRemoting As Boolean
+    Public strRemoteServer As String = ""
+    Public strRemotePort As String = ""
+    ' Popup panels of the base form (zoom hints and auto-completion).
+    Public frmPopup As New NTSPanel
+    Public frmAuto As New NTSPanel
+
+    Private bActivatedFirst As Boolean
+
+    ' Raised once, the first time the form is activated, after Load.
+    Public Event ActivatedFirst(ByVal sender As Object, ByVal e As EventArgs)
+
+    Protected Overrides Sub OnActivated(ByVal e As EventArgs)
+        MyBase.OnActivated(e)
+        RaiseActivatedFirst()
+    End Sub
+
+    Protected Overrides Sub OnShown(ByVal e As EventArgs)
+        MyBase.OnShown(e)
+        ' A window that never gets the focus (no window manager) still counts as activated.
+        RaiseActivatedFirst()
+    End Sub
+
+    Private Sub RaiseActivatedFirst()
+        If bActivatedFirst Then Return
+        bActivatedFirst = True
+        RaiseEvent ActivatedFirst(Me, EventArgs.Empty)
+    End Sub
+
+    ' Messages raised by an entity are shown to the user.
+    Public Overridable Sub GestisciEventiEntity(ByVal sender As Object, ByVal strTipoMsg As String, ByVal strMsg As String)
+        If strTipoMsg = "E" Then
+            oApp.MsgBoxErr(strMsg)
+        Else
+            oApp.MsgBoxInfo(strMsg)
+        End If
+    End Sub
+
+    ' Customer scripts: the form runs the named hook when a script is loaded.
+    Public Overridable Function NTSScriptExec(ByVal strMetodo As String, ByVal frm As Object, Optional ByVal oPar As Object = Nothing) As Object
+        If oScript Is Nothing Then Return Nothing
+        Return CallByName(oScript, strMetodo, CallType.Method, frm, oPar)
+    End Function
+
+    ' Enabling and colours of the controls by the user's profile: the program runs for one user
+    ' with every right, so the state the form gave its controls stands.
+    Public Overridable Sub GctlSetRoules()
+    End Sub
+
+End Class

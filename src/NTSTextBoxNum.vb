@@ -1,0 +1,40 @@
+Imports System.ComponentModel
+
+' Number box: it shows its value with NTSFormat and keeps it between the bounds NTSSetParam
+' gives; a value out of the bounds is refused and the previous one comes back.
+Public Class NTSTextBoxNum
+    Inherits DevExpress.XtraEditors.TextEdit
+
+    Public oMenu As CLE__MENU
+    Public NTSDbField As String = ""
+    Public NTSFormat As String = "0"
+    Public NTSForzaVisZoom As Boolean
+    Public NTSOldValue As String = ""
+    Protected strDescr As String = ""
+    Protected dMin As Decimal = Decimal.MinValue
+    Protected dMax As Decimal = Decimal.MaxValue
+
+    Public Overridable Sub NTSSetParam(ByVal Menu As CLE__MENU, ByVal strCaption As String, ByVal strFormat As String, Optional ByVal nInteri As Integer = 0, Optional ByVal dMinimo As Decimal = Decimal.MinValue, Optional ByVal dMassimo As Decimal = Decimal.MaxValue)
+        oMenu = Menu
+        strDescr = strCaption
+        NTSFormat = strFormat
+        dMin = dMinimo
+        dMax = dMassimo
+    End Sub
+
+    Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+        NTSOldValue = Text
+        MyBase.OnEnter(e)
+    End Sub
+
+    Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
+        Dim dVal As Decimal = NTSCDec(Text)
+        If dVal < dMin OrElse dVal > dMax Then
+            If oMenu IsNot Nothing Then oMenu.App.MsgBoxErr(strDescr & ": il valore deve essere compreso tra " & dMin.ToString(NTSFormat) & " e " & dMax.ToString(NTSFormat))
+            Text = NTSOldValue
+        Else
+            Text = dVal.ToString(NTSFormat)
+        End If
+        MyBase.OnValidating(e)
+    End Sub
+End Class

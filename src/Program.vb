@@ -1,0 +1,57 @@
+Imports System.IO
+Imports System.Reflection
+
+' Start: SytaVan.exe <FORM> [db=<file>] [ditta=<company>] [name=value ...]
+' The name=value pairs fill the parameters that the calling program hands to the child; after
+' the child closes, the parameters it changed are printed as name=value.
+Public Module Program
+
+    Public Function Main(ByVal args As String()) As Integer
+        If args.Length = 0 Then
+            Console.Error.WriteLine("Uso: SytaVan.exe <FORM> [db=<file>] [ditta=<ditta>] [nome=valore ...]")
+            Return 2
+        End If
+        Application.EnableVisualStyles()
+        Dim strDb As String = "SytaVan.db"
+        Dim strDitta As String = "01"
+        Dim oParam As New CLE__CLDP
+        For Each strArg As String In args.Skip(1)
+            Dim n As Integer = strArg.IndexOf("="c)
+            Dim strNome As String = If(n < 0, strArg, strArg.Substring(0, n))
+            Dim strVal As String = If(n < 0, "", strArg.Substring(n + 1))
+            Select Case strNome.ToLower
+                Case "db" : strDb = strVal
+                Case "ditta" : strDitta = strVal
+                Case Else
+                    If Not ImpostaCampo(oParam, strNome, strVal) Then
+                        Console.Error.WriteLine("Parametro sconosciuto: " & strNome)
+                        Return 2
+                    End If
+            End Select
+        Next
+        Dim oApp As New CLE__APP(strDitta, AppDomain.CurrentDomain.BaseDirectory)
+        Dim oMenu As New CLE__MENU(oApp, Path.GetFullPath(strDb))
+        Dim oPrima As Dictionary(Of String, String) = Valori(oParam)
+        If Not oMenu.RunChild("SytaVan", args(0), "", strDitta, "", "", oParam, "", True, True) Then Return 1
+        For Each kv As KeyValuePair(Of String, String) In Valori(oParam)
+            If oPrima(kv.Key) <> kv.Value Then Console.WriteLine(kv.Key & "=" & kv.Value)
+        Next
+        Return 0
+    End Function
+
+    Private Function ImpostaCampo(ByVal obj As Object, ByVal strNome As String, ByVal strVal As String) As Boolean
+        Dim fi As FieldInfo = obj.GetType.GetField(strNome, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+        If fi Is Nothing Then Return False
+        fi.SetValue(obj, Convert.ChangeType(strVal, fi.FieldType, Globalization.CultureInfo.InvariantCulture))
+        Return True
+    End Function
+
+    Private Function Valori(ByVal obj As Object) As Dictionary(Of String, String)
+        Dim d As New Dictionary(Of String, String)
+        For Each fi As FieldInfo In obj.GetType.GetFields(BindingFlags.Public Or BindingFlags.Instance)
+            d(fi.Name) = Convert.ToString(fi.GetValue(obj), Globalization.CultureInfo.InvariantCulture)
+        Next
+        Return d
+    End Function
+
+End Module
