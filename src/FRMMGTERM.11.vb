@@ -137,11 +137,11 @@ Partial Public Class FRMMGTERM
             ' rejected, while a disabled description in column 1 is ignored. And is not
             ' short-circuiting in VB, so both sides are always evaluated.
             If ckDescrizione.Checked And edPosArt.Text = edPosDescr.Text Then
-                oApp.MsgBoxErr(oApp.Tr(Me, 128571245200312500, "La posizione del campo descrizione non deve essere uguale alla posizione del campo quantità."))
+                oApp.MsgBoxErr(oApp.Tr(Me, 128571245200312500, "La posizione del campo descrizione non deve essere uguale alla posizione del campo articolo."))
                 Return False
             End If
             If ckDesint.Checked And edPosArt.Text = edPosDesint.Text Then
-                oApp.MsgBoxErr(oApp.Tr(Me, 129037935620266712, "La posizione del campo descrizione interna non deve essere uguale alla posizione del campo quantità."))
+                oApp.MsgBoxErr(oApp.Tr(Me, 129037935620266712, "La posizione del campo descrizione interna non deve essere uguale alla posizione del campo articolo."))
                 Return False
             End If
             If ckQuant.Checked And edPosArt.Text = edPosQua.Text Then
@@ -1008,7 +1008,7 @@ Partial Public Class FRMMGTERM
             oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermScont4Stop", "0", " ", "...", "...", "...")
             oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermScont5Stop", "0", " ", "...", "...", "...")
             oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermScont6Stop", "0", " ", "...", "...", "...")
-            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDatconsStop", "0", " ", "...", "...", "...")
+            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDatconsStart", "0", " ", "...", "...", "...")
             oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDatconsStop", "0", " ", "...", "...", "...")
 
         Else

@@ -51,10 +51,14 @@ Public Class NTSGridView
         End Set
     End Property
 
+    Protected Overrides ReadOnly Property ShowNewItemRow As Boolean
+        Get
+            Return MyBase.ShowNewItemRow AndAlso bAllowInsert
+        End Get
+    End Property
+
     Public Overrides Sub SyncColumns()
-        If GridControl Is Nothing Then Return
-        GridControl.AllowUserToAddRows = bAllowInsert
-        GridControl.AllowUserToDeleteRows = bAllowDelete
+        If GridControl IsNot Nothing Then GridControl.AllowUserToDeleteRows = bAllowDelete
         MyBase.SyncColumns()
     End Sub
 

@@ -1,7 +1,8 @@
 ' Stand-in for the DevExpress WinForms suite (commercial; no registry here serves it).
-' DevExpress.XtraGrid: the grid control is a DataGridView bound to the DataSource; the view
-' holds the columns and options, shows and edits the rows, and tells its subclasses when a
-' cell changes, when a changed row is about to be left and when the focused row moves.
+' DevExpress.XtraGrid: the grid control is a DataGridView that shows the rows of its DataSource
+' (a DataTable, DataView or BindingSource over one); the view holds the columns and options,
+' writes the edits back to the rows, offers a row for new entries, checks a changed row before
+' it is left, and tells its subclasses when a cell changes and when the focused row moves.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraGrid.Columns
@@ -31,11 +32,13 @@ Namespace XtraGrid
         Inherits DataGridView
 
         Private oMainView As BaseView
+        Private oDataSource As Object
         Public ReadOnly Property ViewCollection As New ViewCollection
         Public ReadOnly Property EmbeddedNavigator As New EmbeddedNavigator
 
         Public Sub New()
             AutoGenerateColumns = False
+            AllowUserToAddRows = False
             RowHeadersWidth = 24
             BackgroundColor = SystemColors.Window
         End Sub
@@ -50,10 +53,16 @@ Namespace XtraGrid
             End Set
         End Property
 
-        Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
-            MyBase.OnDataSourceChanged(e)
-            If oMainView IsNot Nothing Then oMainView.SyncColumns()
-        End Sub
+        ' The rows to show; the main view reads them.
+        Public Shadows Property DataSource As Object
+            Get
+                Return oDataSource
+            End Get
+            Set(ByVal value As Object)
+                oDataSource = value
+                If oMainView IsNot Nothing Then oMainView.SetDataSource(value)
+            End Set
+        End Property
 
         Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
             ' A value the editor cannot show (e.g. a code missing from a combo list) is left as it is.
@@ -117,6 +126,9 @@ Namespace XtraGrid.Views.Base
         Public Overridable Property GridControl As GridControl
 
         Public Overridable Sub SyncColumns()
+        End Sub
+
+        Public Overridable Sub SetDataSource(ByVal value As Object)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -196,7 +208,12 @@ Namespace XtraGrid.Views.Grid
         Inherits BaseView
 
         Private oGrid As GridControl
+        Private oList As IBindingList
+        Private bLoading As Boolean
+        Private bReturning As Boolean
         Private nFocusedRow As Integer = -1
+        Private nValidatingRow As Integer = -1
+        Private oRowChanged As DataGridViewRow
         Public ReadOnly Property Columns As GridColumnCollection
         Public ReadOnly Property OptionsCustomization As New OptionsCustomization
         Public ReadOnly Property OptionsFilter As New OptionsFilter
@@ -221,17 +238,18 @@ Namespace XtraGrid.Views.Grid
                 If oGrid Is value Then Return
                 If oGrid IsNot Nothing Then
                     RemoveHandler oGrid.CellValueChanged, AddressOf Grid_CellValueChanged
-                    RemoveHandler oGrid.CurrentCellDirtyStateChanged, AddressOf Grid_CurrentCellDirtyStateChanged
-                    RemoveHandler oGrid.RowValidating, AddressOf Grid_RowValidating
                     RemoveHandler oGrid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
+                    RemoveHandler oGrid.UserDeletingRow, AddressOf Grid_UserDeletingRow
+                    RemoveHandler oGrid.Validating, AddressOf Grid_Validating
                 End If
                 oGrid = value
                 If oGrid IsNot Nothing Then
                     AddHandler oGrid.CellValueChanged, AddressOf Grid_CellValueChanged
-                    AddHandler oGrid.CurrentCellDirtyStateChanged, AddressOf Grid_CurrentCellDirtyStateChanged
-                    AddHandler oGrid.RowValidating, AddressOf Grid_RowValidating
                     AddHandler oGrid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
+                    AddHandler oGrid.UserDeletingRow, AddressOf Grid_UserDeletingRow
+                    AddHandler oGrid.Validating, AddressOf Grid_Validating
                     SyncColumns()
+                    SetDataSource(oGrid.DataSource)
                 End If
             End Set
         End Property
@@ -245,24 +263,118 @@ Namespace XtraGrid.Views.Grid
             End Set
         End Property
 
+        ' A row for new entries is offered at the bottom.
+        Protected Overridable ReadOnly Property ShowNewItemRow As Boolean
+            Get
+                Return OptionsView.NewItemRowPosition <> NewItemRowPosition.None
+            End Get
+        End Property
+
         ' Builds or refreshes the grid's columns from the view's columns.
         Public Overrides Sub SyncColumns()
             If oGrid Is Nothing Then Return
             For Each col As GridColumn In Columns
                 col.Sync()
             Next
+            If oList IsNot Nothing Then LoadRows()
+        End Sub
+
+        Public Overrides Sub SetDataSource(ByVal value As Object)
+            If oList IsNot Nothing Then RemoveHandler oList.ListChanged, AddressOf List_ListChanged
+            oList = Nothing
+            If TypeOf value Is DataTable Then value = CType(value, DataTable).DefaultView
+            If TypeOf value Is IBindingList Then oList = CType(value, IBindingList)
+            If oList IsNot Nothing Then AddHandler oList.ListChanged, AddressOf List_ListChanged
+            LoadRows()
+        End Sub
+
+        ' The table whose rows are shown.
+        Public ReadOnly Property DataTable As DataTable
+            Get
+                If oList Is Nothing Then Return Nothing
+                Dim dv As DataView = TryCast(If(TypeOf oList Is BindingSource, CType(oList, BindingSource).List, oList), DataView)
+                If dv Is Nothing Then Return Nothing
+                Return dv.Table
+            End Get
+        End Property
+
+        ' Fills the grid with the rows of the list, keeping the focused cell where it can.
+        Public Sub LoadRows()
+            If oGrid Is Nothing Then Return
+            Dim nRow As Integer = If(oGrid.CurrentCell Is Nothing, -1, oGrid.CurrentCell.RowIndex)
+            Dim nCol As Integer = If(oGrid.CurrentCell Is Nothing, -1, oGrid.CurrentCell.ColumnIndex)
+            bLoading = True
+            Try
+                If oGrid.IsCurrentCellInEditMode Then oGrid.CancelEdit()
+                oGrid.Rows.Clear()
+                oRowChanged = Nothing
+                If oList IsNot Nothing Then
+                    For Each obj As Object In oList
+                        Dim drv As DataRowView = TryCast(obj, DataRowView)
+                        If drv Is Nothing OrElse drv.IsNew Then Continue For
+                        Dim r As DataGridViewRow = oGrid.Rows(oGrid.Rows.Add())
+                        r.Tag = drv.Row
+                        FillRow(r)
+                    Next
+                End If
+                If ShowNewItemRow AndAlso DataTable IsNot Nothing Then AddNewItemRow()
+                If nRow >= 0 AndAlso oGrid.Rows.Count > 0 AndAlso nCol >= 0 AndAlso nCol < oGrid.Columns.Count AndAlso oGrid.Columns(nCol).Visible Then
+                    oGrid.CurrentCell = oGrid.Rows(Math.Min(nRow, oGrid.Rows.Count - 1)).Cells(nCol)
+                End If
+            Finally
+                bLoading = False
+            End Try
+            nFocusedRow = FocusedRowHandle
+        End Sub
+
+        Private Sub AddNewItemRow()
+            Dim r As DataGridViewRow = oGrid.Rows(oGrid.Rows.Add())
+            r.HeaderCell.Value = "*"
+        End Sub
+
+        ' Shows the values of the row behind a grid row.
+        Private Sub FillRow(ByVal r As DataGridViewRow)
+            Dim dr As DataRow = TryCast(r.Tag, DataRow)
+            If dr Is Nothing OrElse dr.RowState = DataRowState.Deleted OrElse dr.RowState = DataRowState.Detached Then Return
+            Dim bWasLoading As Boolean = bLoading
+            bLoading = True
+            For Each c As DataGridViewColumn In oGrid.Columns
+                If c.DataPropertyName <> "" AndAlso dr.Table.Columns.Contains(c.DataPropertyName) Then
+                    If oGrid.IsCurrentCellInEditMode AndAlso oGrid.CurrentCell.RowIndex = r.Index AndAlso oGrid.CurrentCell.ColumnIndex = c.Index Then Continue For
+                    r.Cells(c.Index).Value = dr(c.DataPropertyName)
+                End If
+            Next
+            bLoading = bWasLoading
+        End Sub
+
+        Private Sub List_ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            If bLoading Then Return
+            If e.ListChangedType = ListChangedType.ItemChanged AndAlso e.NewIndex >= 0 AndAlso e.NewIndex < oList.Count Then
+                Dim drv As DataRowView = TryCast(oList(e.NewIndex), DataRowView)
+                If drv IsNot Nothing Then
+                    For Each r As DataGridViewRow In oGrid.Rows
+                        If r.Tag Is drv.Row Then
+                            FillRow(r)
+                            Return
+                        End If
+                    Next
+                End If
+            End If
+            LoadRows()
         End Sub
 
         ' Data rows shown, without the row for new entries.
         Public ReadOnly Property RowCount As Integer
             Get
                 If oGrid Is Nothing Then Return 0
-                Return oGrid.Rows.Count - If(oGrid.AllowUserToAddRows AndAlso oGrid.Rows.Count > 0 AndAlso oGrid.Rows(oGrid.Rows.Count - 1).IsNewRow, 1, 0)
+                Return oGrid.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Tag IsNot Nothing)
             End Get
         End Property
 
         Public Property FocusedRowHandle As Integer
             Get
+                ' While a row is checked it is the focused one, whatever cell was clicked.
+                If nValidatingRow >= 0 Then Return nValidatingRow
                 If oGrid Is Nothing OrElse oGrid.CurrentCell Is Nothing Then Return -1
                 Return oGrid.CurrentCell.RowIndex
             End Get
@@ -289,16 +401,19 @@ Namespace XtraGrid.Views.Grid
         Public ReadOnly Property EditingValue As Object
             Get
                 If oGrid Is Nothing OrElse oGrid.CurrentCell Is Nothing Then Return Nothing
-                If oGrid.IsCurrentCellInEditMode Then Return oGrid.CurrentCell.EditedFormattedValue
+                If oGrid.IsCurrentCellInEditMode Then
+                    If TypeOf oGrid.EditingControl Is ComboBox Then Return CType(oGrid.EditingControl, ComboBox).SelectedValue
+                    Return oGrid.EditingControl.Text
+                End If
                 Return oGrid.CurrentCell.Value
             End Get
         End Property
 
         Public Function GetDataRow(ByVal rowHandle As Integer) As DataRow
             If oGrid Is Nothing OrElse rowHandle < 0 OrElse rowHandle >= oGrid.Rows.Count Then Return Nothing
-            Dim drv As DataRowView = TryCast(oGrid.Rows(rowHandle).DataBoundItem, DataRowView)
-            If drv Is Nothing Then Return Nothing
-            Return drv.Row
+            Dim dr As DataRow = TryCast(oGrid.Rows(rowHandle).Tag, DataRow)
+            If dr Is Nothing OrElse dr.RowState = DataRowState.Deleted OrElse dr.RowState = DataRowState.Detached Then Return Nothing
+            Return dr
         End Function
 
         Public Function GetFocusedDataRow() As DataRow
@@ -307,29 +422,22 @@ Namespace XtraGrid.Views.Grid
 
         Public Function GetFocusedRowCellValue(ByVal column As Object) As Object
             Dim col As GridColumn = ResolveColumn(column)
-            If col IsNot Nothing AndAlso col.GridColumnIndex >= 0 AndAlso FocusedRowHandle >= 0 Then
-                Return oGrid.Rows(FocusedRowHandle).Cells(col.GridColumnIndex).Value
-            End If
             Dim dr As DataRow = GetFocusedDataRow()
-            If dr Is Nothing Then Return Nothing
-            Return dr(If(col Is Nothing, CStr(column), col.FieldName))
+            Dim strField As String = If(col Is Nothing, CStr(column), col.FieldName)
+            If dr IsNot Nothing AndAlso dr.Table.Columns.Contains(strField) Then Return dr(strField)
+            If col IsNot Nothing AndAlso col.GridColumnIndex >= 0 AndAlso FocusedRowHandle >= 0 Then Return oGrid.Rows(FocusedRowHandle).Cells(col.GridColumnIndex).Value
+            Return Nothing
         End Function
 
+        ' Sets a value of the focused row as if it had been typed.
         Public Sub SetFocusedRowCellValue(ByVal column As Object, ByVal value As Object)
             Dim col As GridColumn = ResolveColumn(column)
             If col IsNot Nothing AndAlso col.GridColumnIndex >= 0 AndAlso FocusedRowHandle >= 0 Then
-                ' The grid writes the value into the row and reports the change.
                 oGrid.Rows(FocusedRowHandle).Cells(col.GridColumnIndex).Value = value
                 Return
             End If
             Dim dr As DataRow = GetFocusedDataRow()
-            If dr Is Nothing Then Return
-            dr(If(col Is Nothing, CStr(column), col.FieldName)) = value
-            oGrid.InvalidateRow(FocusedRowHandle)
-        End Sub
-
-        Public Sub RefreshData()
-            If oGrid IsNot Nothing Then oGrid.Refresh()
+            If dr IsNot Nothing Then dr(If(col Is Nothing, CStr(column), col.FieldName)) = If(value, DBNull.Value)
         End Sub
 
         Protected Overridable Sub OnCellValueChanged(ByVal e As CellValueChangedEventArgs)
@@ -357,39 +465,101 @@ Namespace XtraGrid.Views.Grid
             Return -1
         End Function
 
+        ' A value typed (or chosen) in a cell goes into its row; in the row for new entries it
+        ' adds the row to the table first.
         Private Sub Grid_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
-            If e.RowIndex < 0 Then Return
+            If bLoading OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            Dim r As DataGridViewRow = oGrid.Rows(e.RowIndex)
+            Dim strField As String = oGrid.Columns(e.ColumnIndex).DataPropertyName
+            Dim dtt As DataTable = DataTable
+            Dim dr As DataRow = TryCast(r.Tag, DataRow)
+            If dtt Is Nothing OrElse strField = "" OrElse Not dtt.Columns.Contains(strField) Then Return
+            Dim value As Object
+            Try
+                value = ConvertValue(r.Cells(e.ColumnIndex).Value, dtt.Columns(strField).DataType)
+            Catch ex As FormatException
+                FillRow(r)
+                Return
+            End Try
+            bLoading = True
+            Try
+                If dr Is Nothing Then
+                    dr = dtt.NewRow
+                    dr(strField) = value
+                    dtt.Rows.Add(dr)
+                    r.Tag = dr
+                    r.HeaderCell.Value = Nothing
+                    If ShowNewItemRow Then AddNewItemRow()
+                Else
+                    dr(strField) = value
+                End If
+                FillRow(r)
+            Finally
+                bLoading = False
+            End Try
+            oRowChanged = r
             Dim col As GridColumn = ColumnOf(e.ColumnIndex)
-            If col Is Nothing Then Return
-            OnCellValueChanged(New CellValueChangedEventArgs(e.RowIndex, col, oGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))
-            oGrid.InvalidateRow(e.RowIndex)
+            If col IsNot Nothing Then OnCellValueChanged(New CellValueChangedEventArgs(e.RowIndex, col, value))
         End Sub
 
-        Private Sub Grid_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As EventArgs)
-            ' Choices from a list and check boxes take effect at once, as in the editor they stand for.
-            If oGrid.IsCurrentCellDirty AndAlso (TypeOf oGrid.CurrentCell Is DataGridViewComboBoxCell OrElse TypeOf oGrid.CurrentCell Is DataGridViewCheckBoxCell) Then
-                oGrid.CommitEdit(DataGridViewDataErrorContexts.Commit)
-            End If
-        End Sub
+        Private Shared Function ConvertValue(ByVal value As Object, ByVal tp As Type) As Object
+            If value Is Nothing OrElse IsDBNull(value) Then Return DBNull.Value
+            If tp Is GetType(String) OrElse tp Is value.GetType Then Return If(tp Is GetType(String), Convert.ToString(value), value)
+            Dim strVal As String = Convert.ToString(value).Trim
+            If strVal = "" Then Return DBNull.Value
+            If tp Is GetType(Boolean) Then Return strVal = "1" OrElse strVal = "-1" OrElse strVal.ToLower = "true"
+            If tp Is GetType(Date) Then Return Date.Parse(strVal, Globalization.CultureInfo.CurrentCulture)
+            Return Convert.ChangeType(Decimal.Parse(strVal, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture), tp)
+        End Function
 
-        Private Sub Grid_RowValidating(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
-            If e.RowIndex < 0 OrElse e.RowIndex >= oGrid.Rows.Count Then Return
-            Dim drv As DataRowView = TryCast(oGrid.Rows(e.RowIndex).DataBoundItem, DataRowView)
-            If drv Is Nothing OrElse Not (drv.IsNew OrElse drv.IsEdit OrElse oGrid.IsCurrentRowDirty) Then Return
-            If oGrid.IsCurrentCellInEditMode Then oGrid.CommitEdit(DataGridViewDataErrorContexts.Commit)
-            ' A new row joins its table before it is checked, so the checks see it among the others.
-            If drv.IsNew Then drv.EndEdit()
-            Dim args As New RowAllowEventArgs(e.RowIndex)
-            OnValidateRow(args)
-            If Not args.Allow Then e.Cancel = True
-        End Sub
+        ' A changed row is checked before another row takes the focus; a refusal keeps it.
+        Private Function ValidateChangedRow() As Boolean
+            If oRowChanged Is Nothing OrElse oRowChanged.Index < 0 Then Return True
+            Dim args As New RowAllowEventArgs(oRowChanged.Index)
+            nValidatingRow = oRowChanged.Index
+            Try
+                OnValidateRow(args)
+            Finally
+                nValidatingRow = -1
+            End Try
+            If args.Allow Then oRowChanged = Nothing
+            Return args.Allow
+        End Function
 
         Private Sub Grid_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
+            If bLoading OrElse bReturning Then Return
             Dim nNew As Integer = FocusedRowHandle
-            If nNew = nFocusedRow Then Return
+            If nNew = nFocusedRow OrElse nNew < 0 Then Return
+            If oRowChanged IsNot Nothing AndAlso oRowChanged.Index = nFocusedRow AndAlso Not ValidateChangedRow() Then
+                bReturning = True
+                Try
+                    oGrid.CurrentCell = oRowChanged.Cells(oGrid.CurrentCell.ColumnIndex)
+                Finally
+                    bReturning = False
+                End Try
+                Return
+            End If
             Dim nPrev As Integer = nFocusedRow
             nFocusedRow = nNew
+            If oList IsNot Nothing AndAlso TypeOf oList Is BindingSource AndAlso GetDataRow(nNew) IsNot Nothing Then
+                Dim bs As BindingSource = CType(oList, BindingSource)
+                For i As Integer = 0 To bs.Count - 1
+                    If TypeOf bs(i) Is DataRowView AndAlso CType(bs(i), DataRowView).Row Is GetDataRow(nNew) Then bs.Position = i
+                Next
+            End If
             OnFocusedRowChanged(New FocusedRowChangedEventArgs(nPrev, nNew))
+        End Sub
+
+        Private Sub Grid_Validating(ByVal sender As Object, ByVal e As CancelEventArgs)
+            If oGrid.IsCurrentCellInEditMode Then oGrid.EndEdit()
+            If Not ValidateChangedRow() Then e.Cancel = True
+        End Sub
+
+        Private Sub Grid_UserDeletingRow(ByVal sender As Object, ByVal e As DataGridViewRowCancelEventArgs)
+            ' The row goes from its table; the grid follows the table.
+            e.Cancel = True
+            Dim dr As DataRow = TryCast(e.Row.Tag, DataRow)
+            If dr IsNot Nothing Then dr.Delete()
         End Sub
     End Class
 
@@ -519,7 +689,8 @@ Namespace XtraGrid.Columns
         Public Sub Sync()
             If View Is Nothing OrElse View.GridControl Is Nothing Then Return
             Dim grid As GridControl = View.GridControl
-            If oGridCol Is Nothing OrElse oGridCol.DataGridView Is Nothing Then
+            Dim bNew As Boolean = oGridCol Is Nothing OrElse oGridCol.DataGridView Is Nothing
+            If bNew Then
                 oGridCol = CreateGridColumn()
                 Dim nPos As Integer = 0
                 For Each c As GridColumn In View.Columns
@@ -534,6 +705,7 @@ Namespace XtraGrid.Columns
             oGridCol.Visible = bVisible
             oGridCol.ReadOnly = Not IsEditable()
             oGridCol.SortMode = DataGridViewColumnSortMode.NotSortable
+            If bNew Then View.LoadRows()
         End Sub
     End Class
 
