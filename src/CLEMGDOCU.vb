@@ -209,4 +209,16 @@ Public Class CLEMGDOCU
 
 #End Region
 
+#Region "Scheda di trasporto"
+
+#End Region
+
+#Region "Lotti, ubicazioni e matricole"
+
+#End Region
+
+#Region "Evasione ordini da barcode"
+
+#End Region
+
 End Class

@@ -57,4 +57,37 @@ Public Class FRM__CHIL
     Public Overridable Sub GctlSetRoules()
     End Sub
 
+    ' Shows (when bVisible) and enables a control or grid column, as far as the profile allows.
+    Public Overridable Sub GctlSetVisEnab(ByVal ctl As Object, ByVal bVisible As Boolean)
+        ctl.Enabled = True
+        If bVisible Then ctl.Visible = True
+    End Sub
+
+    ' Default values of the profile for a new record: none beyond the entity's own.
+    Public Overridable Sub GctlApplicaDefaultValue(ByVal bSoloVuoti As Boolean)
+    End Sub
+
+    ' Values the profile requires before a save: none, so the save may go on.
+    Public Overridable Function GctlControllaOutNotEqual() As Boolean
+        Return True
+    End Function
+
+    ' Commits what is being typed in the focused control (a grid cell included) to its data.
+    Public Overridable Function ValidaLastControl() As Boolean
+        Dim ctl As Control = ActiveControl
+        While TypeOf ctl Is ContainerControl AndAlso CType(ctl, ContainerControl).ActiveControl IsNot Nothing
+            ctl = CType(ctl, ContainerControl).ActiveControl
+        End While
+        If TypeOf ctl Is DataGridView Then
+            CType(ctl, DataGridView).EndEdit()
+        ElseIf TypeOf ctl Is DataGridViewTextBoxEditingControl OrElse TypeOf ctl Is DataGridViewComboBoxEditingControl Then
+            CType(ctl, IDataGridViewEditingControl).EditingControlDataGridView.EndEdit()
+        ElseIf ctl IsNot Nothing Then
+            For Each b As Binding In ctl.DataBindings
+                b.WriteValue()
+            Next
+        End If
+        Return Validate()
+    End Function
+
 End Class

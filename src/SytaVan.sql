@@ -10,3 +10,9 @@ CREATE TABLE regprog (
   rp_valore TEXT,
   PRIMARY KEY (codditt, rp_liv1, rp_liv2, rp_liv3, rp_chiave)
 );
+
+-- Transport sheet (FRMMGSCTR) and its lookups.
+
+-- Articles, warehouses, lots and locations (FRMMGHLLO, FRMDBLOMA).
+
+-- Orders, article barcodes and saved barcode lists (FRMVEHLBC).
