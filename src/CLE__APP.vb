@@ -48,6 +48,11 @@ Public Class CLE__APP
         Return InputBox(strPrompt, "SytaVan", strDefault)
     End Function
 
+    ' Shows a zoom's list window; OK when a row was chosen.
+    Public Overridable Function ShowZoom(ByVal frmZoom As NTSZOOM) As DialogResult
+        Return frmZoom.ShowDialog()
+    End Function
+
     ' Shows a file dialog; a cancelled dialog gives back its file name empty.
     Public Overridable Function ShowFileDialog(ByVal dlg As FileDialog) As DialogResult
         Return dlg.ShowDialog()

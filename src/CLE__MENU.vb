@@ -11,6 +11,7 @@ Public Class CLE__MENU
     ' Opens the database; a new file gets the schema first.
     Public Sub New(ByVal oApp As CLE__APP, ByVal strDbFile As String)
         App = oApp
+        NTSZOOM.oMenu = Me
         Dim bNuovo As Boolean = Not File.Exists(strDbFile)
         oCleComm = New SqliteConnection("Data Source=" & strDbFile)
         oCleComm.Open()

@@ -11,6 +11,8 @@ Public Class TestApp
     Public ReadOnly Risposte As New Queue(Of DialogResult)
     Public ReadOnly Input As New Queue(Of String)
     Public ReadOnly FileScelti As New Queue(Of String)
+    ' Codes to choose in the zooms, by the first column of the list.
+    Public ReadOnly Zoom As New Queue(Of String)
 
     Public Sub New(ByVal strDir As String)
         MyBase.New("01", strDir)
@@ -36,6 +38,18 @@ Public Class TestApp
 
     Public Overrides Function InputBoxNew(ByVal strPrompt As String, ByVal strDefault As String) As String
         Return If(Input.Count > 0, Input.Dequeue, "")
+    End Function
+
+    Public Overrides Function ShowZoom(ByVal frmZoom As NTSZOOM) As DialogResult
+        If Zoom.Count = 0 Then Return DialogResult.Cancel
+        Dim strCod As String = Zoom.Dequeue
+        For i As Integer = 0 To frmZoom.dttZoom.DefaultView.Count - 1
+            If NTSCStr(frmZoom.dttZoom.DefaultView(i)(0)).Trim = strCod Then
+                frmZoom.Scegli(i)
+                Return DialogResult.OK
+            End If
+        Next
+        Return DialogResult.Cancel
     End Function
 
     Public Overrides Function ShowFileDialog(ByVal dlg As FileDialog) As DialogResult

@@ -1,0 +1,82 @@
+' Zoom: a list window over a lookup table; the user picks a row and its code goes back in strIn
+' (and, for the zooms that give more, in the CLE__PATB the caller hands in).
+Public Class NTSZOOM
+    Inherits Form
+
+    ' The code the zoom starts from, and then the code chosen.
+    Public Shared strIn As String = ""
+    ' The menu whose database the zooms read; the menu sets it when it opens the database.
+    Public Shared oMenu As CLE__MENU
+
+    Public ReadOnly grZoom As New DataGridView
+    Public ReadOnly dttZoom As DataTable
+    Public drScelta As DataRow
+
+    Public Sub New(ByVal strTitolo As String, ByVal dtt As DataTable)
+        dttZoom = dtt
+        Text = strTitolo
+        Size = New Size(640, 420)
+        StartPosition = FormStartPosition.CenterParent
+        KeyPreview = True
+        Dim cmdOk As New Button With {.Text = "&Conferma", .Dock = DockStyle.Bottom}
+        grZoom.Dock = DockStyle.Fill
+        grZoom.ReadOnly = True
+        grZoom.AllowUserToAddRows = False
+        grZoom.AllowUserToDeleteRows = False
+        grZoom.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+        grZoom.MultiSelect = False
+        Controls.Add(grZoom)
+        Controls.Add(cmdOk)
+        grZoom.DataSource = dtt
+        AddHandler cmdOk.Click, Sub() ScegliCorrente()
+        AddHandler grZoom.CellDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then Scegli(e.RowIndex)
+        AddHandler Shown, Sub() PosizionaSu(strIn)
+    End Sub
+
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            ScegliCorrente()
+            e.Handled = True
+        ElseIf e.KeyCode = Keys.Escape Then
+            DialogResult = DialogResult.Cancel
+        End If
+        MyBase.OnKeyDown(e)
+    End Sub
+
+    ' The list opens on the row of the code it starts from.
+    Private Sub PosizionaSu(ByVal strCod As String)
+        For i As Integer = 0 To grZoom.Rows.Count - 1
+            If Convert.ToString(grZoom.Rows(i).Cells(0).Value).Trim = strCod.Trim Then
+                grZoom.CurrentCell = grZoom.Rows(i).Cells(0)
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private Sub ScegliCorrente()
+        If grZoom.CurrentRow IsNot Nothing Then Scegli(grZoom.CurrentRow.Index)
+    End Sub
+
+    ' Chooses the row shown at position nRiga.
+    Public Sub Scegli(ByVal nRiga As Integer)
+        drScelta = dttZoom.DefaultView(nRiga).Row
+        DialogResult = DialogResult.OK
+    End Sub
+
+    ' Shows the list; gives back the chosen row, Nothing when the zoom is cancelled.
+    Public Shared Function Apri(ByVal strTitolo As String, ByVal dtt As DataTable) As DataRow
+        Using frm As New NTSZOOM(strTitolo, dtt)
+            If oMenu.App.ShowZoom(frm) <> DialogResult.OK Then Return Nothing
+            Return frm.drScelta
+        End Using
+    End Function
+
+    ' Zooms by name: each reads its list, shows it and hands back the choice.
+    Public Shared Sub ZoomStrIn(ByVal strZoom As String, ByVal strDitta As String, ByRef oPatb As CLE__PATB)
+        Select Case strZoom.ToUpper
+            Case Else
+                oMenu.App.MsgBoxErr("Zoom '" & strZoom & "' non disponibile.")
+        End Select
+    End Sub
+
+End Class
