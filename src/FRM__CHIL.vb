@@ -90,4 +90,33 @@ Public Class FRM__CHIL
         Return Validate()
     End Function
 
+    ' The control a zoom (F5) opens for: the focused one.
+    Public Overridable Function NTSFindControlForZoom() As Control
+        Dim ctl As Control = ActiveControl
+        While TypeOf ctl Is ContainerControl AndAlso CType(ctl, ContainerControl).ActiveControl IsNot Nothing
+            ctl = CType(ctl, ContainerControl).ActiveControl
+        End While
+        Return ctl
+    End Function
+
+    ' Opens the zoom of the focused field's lookup table and puts the chosen code in the field.
+    Public Overridable Sub NTSCallStandardZoom()
+        Dim ctl As Control = NTSFindControlForZoom()
+        Dim nTabe As Integer = 0
+        Dim ctlArt As Control = Nothing
+        If TypeOf ctl Is NTSTextBoxStr Then
+            nTabe = CType(ctl, NTSTextBoxStr).NTSTabe
+            ctlArt = CType(ctl, NTSTextBoxStr).ArtiPerFase
+        ElseIf TypeOf ctl Is NTSTextBoxNum Then
+            nTabe = CType(ctl, NTSTextBoxNum).NTSTabe
+            ctlArt = CType(ctl, NTSTextBoxNum).ArtiPerFase
+        End If
+        If nTabe = 0 OrElse Not ctl.Enabled Then Return
+        NTSZOOM.strIn = ctl.Text
+        If NTSZOOM.ZoomTabe(nTabe, DittaCorrente, If(ctlArt Is Nothing, "", ctlArt.Text)) Then
+            ctl.Text = NTSZOOM.strIn
+            ctl.Focus()
+        End If
+    End Sub
+
 End Class

@@ -11,6 +11,10 @@ Public Class NTSTextBoxNum
     Public NTSForzaVisZoom As Boolean
     Public NTSOldValue As String = ""
     Protected strDescr As String = ""
+    ' Lookup table of the field's zoom (F5), 0 for none; a phase box lists the phases of the
+    ' article in ArtiPerFase.
+    Public NTSTabe As Integer
+    Public ArtiPerFase As Control
     Protected dMin As Decimal = Decimal.MinValue
     Protected dMax As Decimal = Decimal.MaxValue
 
@@ -20,6 +24,16 @@ Public Class NTSTextBoxNum
         NTSFormat = strFormat
         dMin = dMinimo
         dMax = dMassimo
+    End Sub
+
+    Public Overridable Sub NTSSetParamTabe(ByVal Menu As CLE__MENU, ByVal strCaption As String, ByVal nTabe As Integer, Optional ByVal bZoomSoloCodici As Boolean = False)
+        NTSSetParam(Menu, strCaption, "0")
+        NTSTabe = nTabe
+    End Sub
+
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.F5 AndAlso NTSTabe <> 0 AndAlso TypeOf FindForm() Is FRM__CHIL Then CType(FindForm(), FRM__CHIL).NTSCallStandardZoom()
+        MyBase.OnKeyDown(e)
     End Sub
 
     Protected Overrides Sub OnEnter(ByVal e As EventArgs)

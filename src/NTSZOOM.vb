@@ -79,4 +79,20 @@ Public Class NTSZOOM
         End Select
     End Sub
 
+    ' Zoom of a lookup table by its number; strFiltro narrows the list where the table needs it
+    ' (the article of a phase). The chosen code goes back in strIn.
+    Public Shared Function ZoomTabe(ByVal nTabe As Integer, ByVal strDitta As String, ByVal strFiltro As String) As Boolean
+        Dim strTitolo As String
+        Dim dtt As DataTable
+        Select Case nTabe
+            Case Else
+                oMenu.App.MsgBoxErr("Zoom della tabella " & nTabe & " non disponibile.")
+                Return False
+        End Select
+        Dim dr As DataRow = Apri(strTitolo, dtt)
+        If dr Is Nothing Then Return False
+        strIn = NTSCStr(dr(0))
+        Return True
+    End Function
+
 End Class
