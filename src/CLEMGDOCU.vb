@@ -215,6 +215,119 @@ Public Class CLEMGDOCU
 
 #Region "Lotti, ubicazioni e matricole"
 
+    ' The lot/location picker (FRMMGHLLO): article, warehouse and phase set by its caller.
+    Public strHlloCodart As String = ""
+    Public strHlloDesart As String = ""
+    Public nHlloMagaz As Integer
+    Public nHlloFase As Integer
+    Public strHlloDesmaga As String = ""
+    ' How the article's stock is kept: 1 by lot, 2 by location, 3 by both.
+    Public nTipoGestArticolo As Integer
+    ' The choice handed back: lot, location, net availability of the lot, cancelled.
+    Public lHlloLotto As Integer
+    Public strHlloUbicaz As String = ""
+    Public dHlloQuant As Decimal
+    Public nHlloTipoGestArt As Integer
+    Public bHlloAnnullato As Boolean
+
+    ' The article's row (ar_geslotti, ar_gesubic ...); False when it does not exist.
+    Public Overridable Function Artico_Validated(ByVal strCodart As String, ByRef dtt As DataTable) As Boolean
+        Try
+            dtt = OpenRecordset(oCleComm, "SELECT * FROM artico WHERE codditt = @p0 AND ar_codart = @p1", oApp.Ditta, strCodart)
+            Return dtt.Rows.Count > 0
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    Public Overridable Function Artfasi_Validated(ByVal nFase As Integer, ByVal strCodart As String, ByRef strDescr As String) As Boolean
+        Try
+            Dim dtt As DataTable = OpenRecordset(oCleComm, "SELECT af_descr FROM artfasi WHERE codditt = @p0 AND af_codart = @p1 AND af_fase = @p2", oApp.Ditta, strCodart, nFase)
+            strDescr = If(dtt.Rows.Count = 0, "", NTSCStr(dtt.Rows(0)!af_descr))
+            Return dtt.Rows.Count > 0
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    Public Overridable Function Tabmaga_Validated(ByVal strCodmaga As String, ByRef strDescr As String) As Boolean
+        Try
+            Dim dtt As DataTable = OpenRecordset(oCleComm, "SELECT tb_desmaga FROM tabmaga WHERE codditt = @p0 AND tb_codmaga = @p1", oApp.Ditta, NTSCInt(strCodmaga))
+            strDescr = If(dtt.Rows.Count = 0, "", NTSCStr(dtt.Rows(0)!tb_desmaga))
+            Return dtt.Rows.Count > 0
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ' Puts in ds the table LOTCPRO: the open balances (on hand not 0) of strHlloCodart in
+    ' warehouse nHlloMagaz and phase nHlloFase, one row per lot (nTipoGestArticolo 1), per
+    ' location (2) or per lot and location, with the lot's data and xx_qtaeva (to assign) 0.
+    Public Overridable Function HlloApri(ByVal strDitta As String, ByRef ds As DataSet) As Boolean
+        Try
+            Dim strLotto As String = If(nTipoGestArticolo = 2, "0", "lp_lotto")
+            Dim strUbicaz As String = If(nTipoGestArticolo = 1, "''", "lp_ubicaz")
+            Dim dttSaldi As DataTable = OpenRecordset(oCleComm, "SELECT s.*, IFNULL(alo_lottox, '') AS alo_lottox, IFNULL(alo_codalf, '') AS alo_codalf, IFNULL(alo_descr, '') AS alo_descr, alo_dtprep, alo_dtscad, IFNULL(alo_note, '') AS alo_note FROM " &
+                "(SELECT " & strLotto & " AS lotto, " & strUbicaz & " AS ubicaz, SUM(lp_esist) AS esist, SUM(lp_impeg) AS impeg, SUM(lp_ordin) AS ordin FROM lotcpro " &
+                "WHERE codditt = @p0 AND lp_codart = @p1 AND lp_magaz = @p2 AND lp_fase = @p3 GROUP BY 1, 2 HAVING SUM(lp_esist) <> 0) s " &
+                "LEFT JOIN analotti ON codditt = @p0 AND alo_codart = @p1 AND alo_lotto = s.lotto ORDER BY s.lotto, s.ubicaz", strDitta, strHlloCodart, nHlloMagaz, nHlloFase)
+            Dim dtt As New DataTable("LOTCPRO")
+            For Each strCol As String In {"xx_lottox", "xx_ubicaz", "xx_descr", "xx_codalf", "xx_note"}
+                dtt.Columns.Add(strCol, GetType(String))
+            Next
+            dtt.Columns.Add("xx_lotto", GetType(Integer))
+            For Each strCol As String In {"xx_esist", "xx_disponibilita", "xx_dispnetta", "xx_qtaeva"}
+                dtt.Columns.Add(strCol, GetType(Decimal))
+            Next
+            dtt.Columns.Add("xx_dtprep", GetType(Date))
+            dtt.Columns.Add("xx_dtscad", GetType(Date))
+            ' Availability: on hand less committed plus on order; net: less committed only.
+            For Each dr As DataRow In dttSaldi.Rows
+                Dim dNetta As Decimal = NTSCDec(dr!esist) - NTSCDec(dr!impeg)
+                dtt.Rows.Add(NTSCStr(dr!alo_lottox), NTSCStr(dr!ubicaz), NTSCStr(dr!alo_descr), NTSCStr(dr!alo_codalf), NTSCStr(dr!alo_note), NTSCInt(dr!lotto),
+                             NTSCDec(dr!esist), dNetta + NTSCDec(dr!ordin), dNetta, 0D, dr!alo_dtprep, dr!alo_dtscad)
+            Next
+            dtt.AcceptChanges()
+            If ds.Tables.Contains("LOTCPRO") Then ds.Tables.Remove("LOTCPRO")
+            ds.Tables.Add(dtt)
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ' The lots to consume for dQta at the date strData, in dtt (alo_lotto, xx_dispnetta) in the
+    ' order of use: lots with net availability not expired at that date, the first to expire
+    ' first (lots without expiry last), then the oldest, as many as cover the quantity.
+    Public Overridable Function Hllo_ProponiLottox(ByVal strCodart As String, ByVal nFase As Integer, ByVal nMagaz As Integer, ByVal dQta As Decimal, ByVal strData As String, ByRef dtt As DataTable) As Boolean
+        Try
+            Dim dttLotti As DataTable = OpenRecordset(oCleComm, "SELECT lp_lotto AS alo_lotto, SUM(lp_esist - lp_impeg) AS xx_dispnetta FROM lotcpro " &
+                "LEFT JOIN analotti ON analotti.codditt = lotcpro.codditt AND alo_codart = lp_codart AND alo_lotto = lp_lotto " &
+                "WHERE lotcpro.codditt = @p0 AND lp_codart = @p1 AND lp_magaz = @p2 AND lp_fase = @p3 AND lp_lotto <> 0 AND (alo_dtscad IS NULL OR date(alo_dtscad) >= @p4) " &
+                "GROUP BY lp_lotto HAVING SUM(lp_esist - lp_impeg) > 0 ORDER BY alo_dtscad IS NULL, date(alo_dtscad), date(alo_dtprep), lp_lotto",
+                oApp.Ditta, strCodart, nMagaz, nFase, CDate(strData).ToString("yyyy-MM-dd"))
+            dtt = dttLotti.Clone
+            Dim dResiduo As Decimal = dQta
+            For Each dr As DataRow In dttLotti.Rows
+                If dResiduo <= 0 Then Exit For
+                dtt.ImportRow(dr)
+                dResiduo -= NTSCDec(dr!xx_dispnetta)
+            Next
+            If dtt.Rows.Count = 0 Then
+                ThrowRemoteEvent("E", "Nessun lotto con disponibilità netta e non scaduto al " & strData & " da proporre.")
+                Return False
+            End If
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
 #End Region
 
 #Region "Evasione ordini da barcode"

@@ -11,6 +11,8 @@ Public Class CLE__APP
     Public AscDir As String = ""
     Public InfoError As String = ""
     Public ErrorLogFile As String = ""
+    ' Display format of quantities.
+    Public FormatQta As String = "#,##0.000"
 
     Public Sub New(ByVal strDitta As String, ByVal strBaseDir As String)
         Ditta = strDitta

@@ -35,6 +35,11 @@ Public Module CLN__STD
         Return CInt(Math.Truncate(NTSCDec(obj)))
     End Function
 
+    ' Rounds to nDec decimals, halves away from zero.
+    Public Function ArrDbl(ByVal dNum As Double, ByVal nDec As Integer) As Double
+        Return Math.Round(dNum, nDec, MidpointRounding.AwayFromZero)
+    End Function
+
     '*-----------------------------------------
     '* Errors: shown through the form's application and written to the log
     '*-----------------------------------------

@@ -15,6 +15,10 @@ Public Class FRMMGHLLO
 
     Public dttRkOut As New DataTable
 
+    ' Init builds the controls: without this constructor the designer-generated class would
+    ' build them here too, and Init would add a second set.
+    Public Sub New()
+    End Sub
 
     Public Function Init(ByRef Menu As CLE__MENU, ByRef Param As CLE__CLDP, Optional ByVal Ditta As String = "", Optional ByRef SharedControls As CLE__EVNT = Nothing) As Boolean
         oMenu = Menu

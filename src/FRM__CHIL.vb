@@ -14,6 +14,9 @@ Public Class FRM__CHIL
     ' Popup panels of the base form (zoom hints and auto-completion).
     Public frmPopup As New NTSPanel
     Public frmAuto As New NTSPanel
+    ' Articles of the smart article search, and the help page of the form.
+    Public dttSmartArt As New DataTable
+    Public HelpContext As String = ""
 
     Private bActivatedFirst As Boolean
 

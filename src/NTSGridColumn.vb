@@ -1,4 +1,5 @@
-' Column of an NTSGridView; NTSSetParamCMB shows a list of codes, NTSSetParamNUM a number.
+' Column of an NTSGridView; NTSSetParamCMB shows a list of codes, NTSSetParamNUM a number kept
+' between its bounds, NTSSetParamSTR a text of a greatest length, NTSSetParamDATA a date.
 Public Class NTSGridColumn
     Inherits DevExpress.XtraGrid.Columns.GridColumn
 
@@ -12,6 +13,9 @@ Public Class NTSGridColumn
     Protected dttCombo As DataTable
     Protected strDisplayMember As String = ""
     Protected strValueMember As String = ""
+    Protected nMaxLen As Integer
+    Protected dMin As Decimal = Decimal.MinValue
+    Protected dMax As Decimal = Decimal.MaxValue
     Private bEnabled As Boolean = True
 
     Public Property Enabled As Boolean
@@ -37,8 +41,33 @@ Public Class NTSGridColumn
         oMenu = Menu
         strDescr = strCaption
         strFormat = strNumFormat
+        dMin = dMinimo
+        dMax = dMassimo
         Rebuild()
     End Sub
+
+    ' nMaxLength 0: no limit.
+    Public Overridable Sub NTSSetParamSTR(ByVal Menu As CLE__MENU, ByVal strCaption As String, ByVal nMaxLength As Integer, Optional ByVal bAcceptBlank As Boolean = False)
+        oMenu = Menu
+        strDescr = strCaption
+        nMaxLen = nMaxLength
+        Rebuild()
+    End Sub
+
+    Public Overridable Sub NTSSetParamDATA(ByVal Menu As CLE__MENU, ByVal strCaption As String, Optional ByVal bAcceptNull As Boolean = False)
+        oMenu = Menu
+        strDescr = strCaption
+        strFormat = "d"
+        Rebuild()
+    End Sub
+
+    ' A number out of the bounds is refused with a message, and the cell keeps its value.
+    Public Overrides Function AcceptValue(ByVal value As Object) As Boolean
+        Dim dVal As Decimal = NTSCDec(value)
+        If dVal >= dMin AndAlso dVal <= dMax Then Return True
+        If oMenu IsNot Nothing Then oMenu.App.MsgBoxErr(strDescr & ": il valore deve essere compreso tra " & dMin.ToString(strFormat) & " e " & dMax.ToString(strFormat))
+        Return False
+    End Function
 
     Protected Overrides Function CreateGridColumn() As DataGridViewColumn
         If dttCombo IsNot Nothing Then
@@ -54,11 +83,11 @@ Public Class NTSGridColumn
             colText.DefaultCellStyle.Format = strFormat
             colText.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         End If
+        If nMaxLen > 0 AndAlso TypeOf colText Is DataGridViewTextBoxColumn Then CType(colText, DataGridViewTextBoxColumn).MaxInputLength = nMaxLen
         Return colText
     End Function
 
     Protected Overrides Function IsEditable() As Boolean
-        Dim grv As NTSGridView = TryCast(View, NTSGridView)
-        Return MyBase.IsEditable() AndAlso bEnabled AndAlso (grv Is Nothing OrElse grv.NTSAllowUpdate)
+        Return MyBase.IsEditable() AndAlso bEnabled
     End Function
 End Class

@@ -1,7 +1,9 @@
 Imports DevExpress.XtraGrid.Views.Base
 
 ' View of an NTSGrid: it shows and edits the rows of the grid's DataSource and raises the NTS
-' events; NTSAllowInsert, NTSAllowUpdate and NTSAllowDelete say what the user may do.
+' events; NTSAllowInsert and NTSAllowDelete say whether the user may add and delete rows,
+' NTSAllowUpdate whether a changed row is checked (NTSBeforeRowUpdate) before it is left: the
+' columns' own settings say which cells may be edited.
 Public Class NTSGridView
     Inherits DevExpress.XtraGrid.Views.Grid.GridView
 
@@ -72,7 +74,7 @@ Public Class NTSGridView
     End Sub
 
     Protected Overrides Sub OnValidateRow(ByVal e As RowAllowEventArgs)
-        RaiseEvent NTSBeforeRowUpdate(Me, e)
+        If bAllowUpdate Then RaiseEvent NTSBeforeRowUpdate(Me, e)
     End Sub
 
     Protected Overrides Sub OnFocusedRowChanged(ByVal e As FocusedRowChangedEventArgs)

@@ -15,6 +15,7 @@ Public Module Program
         Dim strDb As String = "SytaVan.db"
         Dim strDitta As String = "01"
         Dim oParam As New CLE__CLDP
+        Dim lHllo As New List(Of String())
         For Each strArg As String In args.Skip(1)
             Dim n As Integer = strArg.IndexOf("="c)
             Dim strNome As String = If(n < 0, strArg, strArg.Substring(0, n))
@@ -23,7 +24,9 @@ Public Module Program
                 Case "db" : strDb = strVal
                 Case "ditta" : strDitta = strVal
                 Case Else
-                    If Not ImpostaCampo(oParam, strNome, strVal) Then
+                    If args(0).ToUpper = "FRMMGHLLO" Then
+                        lHllo.Add({strNome, strVal})
+                    ElseIf Not ImpostaCampo(oParam, strNome, strVal) Then
                         Console.Error.WriteLine("Parametro sconosciuto: " & strNome)
                         Return 2
                     End If
@@ -31,11 +34,43 @@ Public Module Program
         Next
         Dim oApp As New CLE__APP(strDitta, AppDomain.CurrentDomain.BaseDirectory)
         Dim oMenu As New CLE__MENU(oApp, Path.GetFullPath(strDb))
+        If args(0).ToUpper = "FRMMGHLLO" Then Return ApriHllo(oMenu, strDitta, lHllo)
         Dim oPrima As Dictionary(Of String, String) = Valori(oParam)
         If Not oMenu.RunChild("SytaVan", args(0), "", strDitta, "", "", oParam, "", True, True) Then Return 1
         For Each kv As KeyValuePair(Of String, String) In Valori(oParam)
             If oPrima(kv.Key) <> kv.Value Then Console.WriteLine(kv.Key & "=" & kv.Value)
         Next
+        Return 0
+    End Function
+
+    ' The lot/location picker as FRMDBLOMA opens it: the caller's entity gets the article,
+    ' warehouse and phase (strHlloCodart=, nHlloMagaz=, nHlloFase=, strHlloDesart=), the form the
+    ' quantity to distribute (dQtaTot=); then the choice is printed, with the rows of dttRkOut.
+    Private Function ApriHllo(ByVal oMenu As CLE__MENU, ByVal strDitta As String, ByVal lPar As List(Of String())) As Integer
+        Dim oEnt As Object = Nothing
+        If Not NTSIstanziaDll(oMenu.App.ServerDir, oMenu.App.NetDir, "BNMGDOCU", "BEMGDOCU", oEnt, "") Then Return 1
+        Dim oCleDocu As CLEMGDOCU = CType(oEnt, CLEMGDOCU)
+        oCleDocu.Init(oMenu.App, Nothing, oMenu.oCleComm)
+        Dim frm As New FRMMGHLLO
+        For Each p As String() In lPar
+            If Not ImpostaCampo(oCleDocu, p(0), p(1)) AndAlso Not ImpostaCampo(frm, p(0), p(1)) Then
+                Console.Error.WriteLine("Parametro sconosciuto: " & p(0))
+                Return 2
+            End If
+        Next
+        oCleDocu.Tabmaga_Validated(NTSCStr(oCleDocu.nHlloMagaz), oCleDocu.strHlloDesmaga)
+        frm.dttRkOut = New DataTable
+        If Not frm.Init(oMenu, New CLE__CLDP, strDitta, Nothing) Then Return 1
+        frm.InitEntity(oCleDocu)
+        frm.ShowDialog()
+        Console.WriteLine("lHlloLotto=" & oCleDocu.lHlloLotto)
+        Console.WriteLine("strHlloUbicaz=" & oCleDocu.strHlloUbicaz)
+        Console.WriteLine("dHlloQuant=" & oCleDocu.dHlloQuant.ToString(Globalization.CultureInfo.InvariantCulture))
+        Console.WriteLine("bHlloAnnullato=" & oCleDocu.bHlloAnnullato)
+        For Each dr As DataRow In frm.dttRkOut.Rows
+            Console.WriteLine("dttRkOut=" & String.Join(";", dr.Table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName & "=" & Convert.ToString(dr(c), Globalization.CultureInfo.InvariantCulture))))
+        Next
+        frm.Dispose()
         Return 0
     End Function
 

@@ -276,6 +276,20 @@ Namespace XtraGrid.Views.Grid
             For Each col As GridColumn In Columns
                 col.Sync()
             Next
+            ' The columns shown are in the order of their VisibleIndex, the hidden ones after them.
+            Dim n As Integer = 0
+            bLoading = True
+            Try
+                For Each col As GridColumn In Columns.Where(Function(c) c.GridColumnIndex >= 0).OrderBy(Function(c) If(c.Visible, c.VisibleIndex, Integer.MaxValue)).ToList
+                    If col.GridColumnIndex <> n Then col.MoveTo(n)
+                    n += 1
+                Next
+                For Each c As DataGridViewColumn In oGrid.Columns
+                    c.DisplayIndex = c.Index
+                Next
+            Finally
+                bLoading = False
+            End Try
             If oList IsNot Nothing Then LoadRows()
         End Sub
 
@@ -481,6 +495,11 @@ Namespace XtraGrid.Views.Grid
                 FillRow(r)
                 Return
             End Try
+            Dim col As GridColumn = ColumnOf(e.ColumnIndex)
+            If col IsNot Nothing AndAlso Not col.AcceptValue(value) Then
+                FillRow(r)
+                Return
+            End If
             bLoading = True
             Try
                 If dr Is Nothing Then
@@ -498,7 +517,6 @@ Namespace XtraGrid.Views.Grid
                 bLoading = False
             End Try
             oRowChanged = r
-            Dim col As GridColumn = ColumnOf(e.ColumnIndex)
             If col IsNot Nothing Then OnCellValueChanged(New CellValueChangedEventArgs(e.RowIndex, col, value))
         End Sub
 
@@ -610,7 +628,7 @@ Namespace XtraGrid.Columns
         Private strName As String = ""
         Private strCaption As String = ""
         Private strFieldName As String = ""
-        Private bVisible As Boolean = True
+        Private bVisible As Boolean
         Public Property View As GridView
         Public Property VisibleIndex As Integer
         Public Property FilterMode As ColumnFilterMode = ColumnFilterMode.Value
@@ -678,6 +696,18 @@ Namespace XtraGrid.Columns
         Protected Overridable Function IsEditable() As Boolean
             Return OptionsColumn.AllowEdit AndAlso Not OptionsColumn.ReadOnly
         End Function
+
+        ' Whether a value typed in the column may go into the row.
+        Public Overridable Function AcceptValue(ByVal value As Object) As Boolean
+            Return True
+        End Function
+
+        ' Puts the grid column at position n of the grid.
+        Friend Sub MoveTo(ByVal n As Integer)
+            Dim grid As DataGridView = oGridCol.DataGridView
+            grid.Columns.Remove(oGridCol)
+            grid.Columns.Insert(n, oGridCol)
+        End Sub
 
         ' Replaces the grid column, e.g. after the editor kind changed.
         Public Sub Rebuild()
