@@ -85,6 +85,15 @@ Public Class NTSZOOM
         Dim strTitolo As String
         Dim dtt As DataTable
         Select Case nTabe
+            Case 1
+                strTitolo = "Articoli"
+                dtt = OpenRecordset(oMenu.oCleComm, "SELECT ar_codart, ar_descr FROM artico WHERE codditt = @p0 ORDER BY ar_codart", strDitta)
+            Case 2
+                strTitolo = "Fasi dell'articolo " & strFiltro
+                dtt = OpenRecordset(oMenu.oCleComm, "SELECT af_fase, af_descr FROM artfasi WHERE codditt = @p0 AND af_codart = @p1 ORDER BY af_fase", strDitta, strFiltro)
+            Case 200
+                strTitolo = "Magazzini"
+                dtt = OpenRecordset(oMenu.oCleComm, "SELECT tb_codmaga, tb_desmaga FROM tabmaga WHERE codditt = @p0 ORDER BY tb_codmaga", strDitta)
             Case Else
                 oMenu.App.MsgBoxErr("Zoom della tabella " & nTabe & " non disponibile.")
                 Return False
