@@ -270,8 +270,9 @@ Public Class CLEMGDOCU
         Try
             Dim strLotto As String = If(nTipoGestArticolo = 2, "0", "lp_lotto")
             Dim strUbicaz As String = If(nTipoGestArticolo = 1, "''", "lp_ubicaz")
+            ' TOTAL sums as a real: a fraction is not cut to the type of the first row's value.
             Dim dttSaldi As DataTable = OpenRecordset(oCleComm, "SELECT s.*, IFNULL(alo_lottox, '') AS alo_lottox, IFNULL(alo_codalf, '') AS alo_codalf, IFNULL(alo_descr, '') AS alo_descr, alo_dtprep, alo_dtscad, IFNULL(alo_note, '') AS alo_note FROM " &
-                "(SELECT " & strLotto & " AS lotto, " & strUbicaz & " AS ubicaz, SUM(lp_esist) AS esist, SUM(lp_impeg) AS impeg, SUM(lp_ordin) AS ordin FROM lotcpro " &
+                "(SELECT " & strLotto & " AS lotto, " & strUbicaz & " AS ubicaz, TOTAL(lp_esist) AS esist, TOTAL(lp_impeg) AS impeg, TOTAL(lp_ordin) AS ordin FROM lotcpro " &
                 "WHERE codditt = @p0 AND lp_codart = @p1 AND lp_magaz = @p2 AND lp_fase = @p3 GROUP BY 1, 2 HAVING SUM(lp_esist) <> 0) s " &
                 "LEFT JOIN analotti ON codditt = @p0 AND alo_codart = @p1 AND alo_lotto = s.lotto ORDER BY s.lotto, s.ubicaz", strDitta, strHlloCodart, nHlloMagaz, nHlloFase)
             Dim dtt As New DataTable("LOTCPRO")
@@ -305,7 +306,7 @@ Public Class CLEMGDOCU
     ' first (lots without expiry last), then the oldest, as many as cover the quantity.
     Public Overridable Function Hllo_ProponiLottox(ByVal strCodart As String, ByVal nFase As Integer, ByVal nMagaz As Integer, ByVal dQta As Decimal, ByVal strData As String, ByRef dtt As DataTable) As Boolean
         Try
-            Dim dttLotti As DataTable = OpenRecordset(oCleComm, "SELECT lp_lotto AS alo_lotto, SUM(lp_esist - lp_impeg) AS xx_dispnetta FROM lotcpro " &
+            Dim dttLotti As DataTable = OpenRecordset(oCleComm, "SELECT lp_lotto AS alo_lotto, TOTAL(lp_esist - lp_impeg) AS xx_dispnetta FROM lotcpro " &
                 "LEFT JOIN analotti ON analotti.codditt = lotcpro.codditt AND alo_codart = lp_codart AND alo_lotto = lp_lotto " &
                 "WHERE lotcpro.codditt = @p0 AND lp_codart = @p1 AND lp_magaz = @p2 AND lp_fase = @p3 AND lp_lotto <> 0 AND (alo_dtscad IS NULL OR date(alo_dtscad) >= @p4) " &
                 "GROUP BY lp_lotto HAVING SUM(lp_esist - lp_impeg) > 0 ORDER BY alo_dtscad IS NULL, date(alo_dtscad), date(alo_dtprep), lp_lotto",

@@ -62,6 +62,7 @@ Public Class FRMMGHLLOTest
             Assert.False(frm.grHllo.Columns("xx_lottox").Visible)
             Assert.False(frm.cmdAssegnaLotti.Visible)
             Assert.Equal({"A-01", "B-02"}, frm.grHllo.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("xx_ubicaz").Value)))
+            Assert.Equal(2.5D, frm.grHllo.Rows(1).Cells("xx_esist").Value)
 
             frm = Apri(amb, "MIX1", 0)
             Assert.Equal("Saldo Lotti/Ubicazioni aperti", frm.Text)
