@@ -65,7 +65,7 @@ Public Class NTSGridColumn
     Public Overrides Function AcceptValue(ByVal value As Object) As Boolean
         Dim dVal As Decimal = NTSCDec(value)
         If dVal >= dMin AndAlso dVal <= dMax Then Return True
-        If oMenu IsNot Nothing Then oMenu.App.MsgBoxErr(strDescr & ": il valore deve essere compreso tra " & dMin.ToString(strFormat) & " e " & dMax.ToString(strFormat))
+        If oMenu IsNot Nothing Then oMenu.App.MsgBoxErr(strDescr & ": il valore non può essere " & If(dVal > dMax, "maggiore di " & dMax.ToString(strFormat), "minore di " & dMin.ToString(strFormat)) & ".")
         Return False
     End Function
 

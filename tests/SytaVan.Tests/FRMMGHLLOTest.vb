@@ -79,7 +79,7 @@ Public Class FRMMGHLLOTest
         Using amb As New Ambiente
             Dim frm As FRMMGHLLO = Apri(amb, "LOT1", 10, 10)
             Scrivi(frm, 0, "11")
-            Assert.Contains("compreso", amb.App.Errori.Single)
+            Assert.Contains("maggiore di 10.000", amb.App.Errori.Single)
             Assert.Equal(0D, frm.grvHllo.NTSGetCurrentDataRow!xx_qtaeva)
             Scrivi(frm, 0, "4")
             Scrivi(frm, 1, "5")
