@@ -318,7 +318,7 @@ Public Class FRMMGHLLO
             ' Automatic assignment never adds to manual quantities. Any entered quantity blocks
             ' it.
             If dsHllo.Tables("LOTCPRO").Select("xx_qtaeva > 0").Length > 0 Then
-                oApp.MsgBoxErr(oApp.Tr(Me, 130699382834180155, "Alcune quantità sono già state ssegnate. Operazione interrotta."))
+                oApp.MsgBoxErr(oApp.Tr(Me, 130699382834180155, "Alcune quantità sono già state assegnate. Operazione interrotta."))
                 Exit Sub
             End If
 
