@@ -219,6 +219,291 @@ Public Class CLEMGDOCU
 
 #Region "Evasione ordini da barcode"
 
+    ' The calling document: payment code, destination, account, currency, type and scorporo flag.
+    Public nHlbcCodpaga, nHlbcCoddest, nHlbcValuta As Integer
+    Public lHlbcConto As Integer
+    Public strHlbcTipork As String = ""
+    Public strHlbcScorpo As String = ""
+    ' Scan mode: 0 idle, 1 acquire, 2 delete.
+    Public nHlbcTipoOperaz As Integer
+    ' Options of the document program: a read of a barcode counts the barcode's quantity (else
+    ' one piece); a read may go beyond the residual of the order row (else the excess goes to a
+    ' row without order).
+    Public bBarcodeConQta, bBarcodeDerogaQta As Boolean
+    ' Option: before a terminal import the user picks the orders to fulfil first.
+    Public bHlbcSelezionaOrdiniPreferenziali As Boolean
+    Public bHlbcHasChanges As Boolean
+    ' Log of the rows of the last terminal file that could not be used.
+    Public LogFileName As String = ""
+    Private dsHlbc As DataSet
+
+    ' Fills table SELDOC of ds with the open order rows of the account lHlbcConto in the
+    ' document's currency and scorporo; strWhere, when given, is a further SQL condition on the
+    ' order rows (movord) and headers (testord).
+    Public Overridable Function HlbcGetData(ByVal strWhere As String, ByRef ds As DataSet) As Boolean
+        Try
+            Dim dttOpz As DataTable = OpenRecordset(oCleComm, "SELECT rp_valore FROM regprog WHERE codditt IN (@p0, ' ') AND rp_liv1 = 'BSVEBOLL' AND rp_liv2 = 'Opzioni' AND rp_liv3 = '.' AND rp_chiave = 'SelezionaOrdiniPreferenziali' ORDER BY codditt = ' '", oApp.Ditta)
+            bHlbcSelezionaOrdiniPreferenziali = dttOpz.Rows.Count > 0 AndAlso NTSCInt(dttOpz.Rows(0)!rp_valore) <> 0
+
+            Dim dtt As DataTable = OpenRecordset(oCleComm, "SELECT mo_codart, mo_fase, mo_descr, mo_quant, mo_quaeva, mo_tipork, mo_anno, mo_serie, mo_numord, mo_riga, td_datord AS xx_datord, mo_datcons," &
+                " td_conto AS xx_conto, mo_magaz, td_riferim AS xx_riferim, mo_note, mo_prezzo, mo_scont1, mo_scont2, mo_scont3, mo_scont4, mo_scont5, mo_scont6, mo_commeca, mo_subcommeca," &
+                " td_codpaga AS xx_codpaga, td_coddest AS xx_coddest FROM movord INNER JOIN testord ON testord.codditt = movord.codditt AND td_tipork = mo_tipork AND td_anno = mo_anno AND td_serie = mo_serie AND td_numord = mo_numord" &
+                " WHERE movord.codditt = @p0 AND td_conto = @p1 AND td_valuta = @p2 AND td_scorpo = @p3 AND mo_flevas <> 'S' AND mo_quant > mo_quaeva" &
+                If(strWhere.Trim = "", "", " AND (" & strWhere & ")") & " ORDER BY mo_datcons, mo_tipork, mo_anno, mo_serie, mo_numord, mo_riga", oApp.Ditta, lHlbcConto, nHlbcValuta, strHlbcScorpo)
+            dtt.TableName = "SELDOC"
+            dtt.Columns.Add("xx_qtares", GetType(Decimal), "mo_quant - mo_quaeva")
+            dtt.Columns.Add(New DataColumn("xx_quadaeva", GetType(Decimal)) With {.DefaultValue = 0D})
+            dtt.Columns.Add(New DataColumn("xx_flevasdaeva", GetType(String)) With {.DefaultValue = "C"})
+            dtt.Columns.Add(New DataColumn("xx_prefer", GetType(Integer)) With {.DefaultValue = 0})
+            dtt.Columns.Add(New DataColumn("xx_status", GetType(String)) With {.DefaultValue = "N"})
+            dtt.Columns.Add(New DataColumn("xx_magaz", GetType(String)) With {.DefaultValue = ""})
+            AddHandler dtt.ColumnChanged, Sub() bHlbcHasChanges = True
+            If ds.Tables.Contains("SELDOC") Then ds.Tables.Remove("SELDOC")
+            ds.Tables.Add(dtt)
+            dsHlbc = ds
+            bHlbcHasChanges = False
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ' A barcode read: in mode 1 its quantity is added to the article's rows, in mode 2 taken away;
+    ' dtr gives back the row touched, Nothing when none.
+    Public Overridable Function HlbcProcessBarcode(ByVal strBarcode As String, ByRef dtr As DataRow) As Boolean
+        Try
+            dtr = Nothing
+            Dim nFase As Integer, dConf As Decimal
+            Dim strCodart As String = HlbcArticolo(strBarcode, "B", nFase, dConf)
+            If strCodart Is Nothing Then
+                ThrowRemoteEvent("E", "Barcode '" & strBarcode & "' non trovato.")
+                Return False
+            End If
+            dtr = HlbcMovimenta(strCodart, nFase, If(bBarcodeConQta, dConf, 1D) * If(nHlbcTipoOperaz = 2, -1, 1))
+            Return dtr IsNot Nothing
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ' The article (and phase, and pieces a read counts) that a code names, by kind of code: C
+    ' article, B barcode, A article code of the account, X any of them; Nothing when unknown.
+    Private Function HlbcArticolo(ByVal strCod As String, ByVal strTipo As String, ByRef nFase As Integer, ByRef dConf As Decimal) As String
+        nFase = 0
+        dConf = 1
+        Dim dtt As DataTable
+        If strTipo = "C" OrElse strTipo = "X" Then
+            dtt = OpenRecordset(oCleComm, "SELECT ar_codart FROM artico WHERE codditt = @p0 AND ar_codart = @p1", oApp.Ditta, strCod)
+            If dtt.Rows.Count > 0 Then Return NTSCStr(dtt.Rows(0)!ar_codart)
+        End If
+        If strTipo = "B" OrElse strTipo = "X" Then
+            dtt = OpenRecordset(oCleComm, "SELECT bc_codart, bc_fase, bc_quant FROM barcode WHERE codditt = @p0 AND bc_code = @p1", oApp.Ditta, strCod)
+            If dtt.Rows.Count > 0 Then
+                nFase = NTSCInt(dtt.Rows(0)!bc_fase)
+                If NTSCDec(dtt.Rows(0)!bc_quant) > 0 Then dConf = NTSCDec(dtt.Rows(0)!bc_quant)
+                Return NTSCStr(dtt.Rows(0)!bc_codart)
+            End If
+        End If
+        If strTipo = "A" OrElse strTipo = "X" Then
+            dtt = OpenRecordset(oCleComm, "SELECT ca_codart FROM codarfo WHERE codditt = @p0 AND ca_conto = @p1 AND ca_codarfo = @p2", oApp.Ditta, lHlbcConto, strCod)
+            If dtt.Rows.Count > 0 Then Return NTSCStr(dtt.Rows(0)!ca_codart)
+        End If
+        Return Nothing
+    End Function
+
+    ' dQuant > 0 goes to the quantity to ship of the article's order rows, preferred orders and
+    ' earliest deliveries first, each up to its residual (the excess goes to the first of them
+    ' with bBarcodeDerogaQta, else to the article's row without order). dQuant < 0 is taken from
+    ' the rows that have a quantity, the row without order first, never below 0. Gives back the
+    ' last row touched, Nothing when none.
+    Private Function HlbcMovimenta(ByVal strCodart As String, ByVal nFase As Integer, ByVal dQuant As Decimal) As DataRow
+        Dim dtt As DataTable = dsHlbc.Tables("SELDOC")
+        Dim strArt As String = "mo_codart = " & CStrSQL(strCodart) & " AND mo_fase = " & nFase
+        Dim drRet As DataRow = Nothing
+        If dQuant < 0 Then
+            For Each dr As DataRow In dtt.Select(strArt & " AND xx_quadaeva > 0", "mo_numord, xx_prefer, mo_datcons DESC")
+                Dim dMeno As Decimal = Math.Min(-dQuant, NTSCDec(dr!xx_quadaeva))
+                dr!xx_quadaeva = NTSCDec(dr!xx_quadaeva) - dMeno
+                dQuant += dMeno
+                drRet = dr
+                If dQuant = 0 Then Exit For
+            Next
+            If drRet Is Nothing Then ThrowRemoteEvent("E", "Nessuna quantità da evadere da togliere per l'articolo '" & strCodart & "'.")
+            Return drRet
+        End If
+        Dim drOrd() As DataRow = dtt.Select(strArt & " AND mo_numord <> 0", "xx_prefer DESC, mo_datcons")
+        For Each dr As DataRow In drOrd
+            Dim dPiu As Decimal = Math.Min(dQuant, NTSCDec(dr!xx_qtares) - NTSCDec(dr!xx_quadaeva))
+            If dPiu > 0 Then
+                dr!xx_quadaeva = NTSCDec(dr!xx_quadaeva) + dPiu
+                dQuant -= dPiu
+                drRet = dr
+            End If
+        Next
+        If dQuant > 0 Then
+            drRet = If(bBarcodeDerogaQta AndAlso drOrd.Length > 0, drOrd(0), HlbcRigaSenzaOrdine(strCodart, nFase))
+            drRet!xx_quadaeva = NTSCDec(drRet!xx_quadaeva) + dQuant
+        End If
+        Return drRet
+    End Function
+
+    ' The article's row without order, added when missing, with the document's account, payment
+    ' code and destination.
+    Private Function HlbcRigaSenzaOrdine(ByVal strCodart As String, ByVal nFase As Integer) As DataRow
+        Dim dtt As DataTable = dsHlbc.Tables("SELDOC")
+        Dim drs() As DataRow = dtt.Select("mo_codart = " & CStrSQL(strCodart) & " AND mo_fase = " & nFase & " AND mo_numord = 0")
+        If drs.Length > 0 Then Return drs(0)
+        Dim dttArt As DataTable = OpenRecordset(oCleComm, "SELECT ar_descr FROM artico WHERE codditt = @p0 AND ar_codart = @p1", oApp.Ditta, strCodart)
+        Dim dr As DataRow = dtt.NewRow
+        dr!mo_codart = strCodart
+        dr!mo_fase = nFase
+        dr!mo_descr = If(dttArt.Rows.Count > 0, dttArt.Rows(0)!ar_descr, "")
+        dr!mo_tipork = " "
+        dr!mo_anno = 0
+        dr!mo_serie = " "
+        dr!mo_numord = 0
+        dr!mo_riga = 0
+        dr!mo_quant = 0
+        dr!mo_quaeva = 0
+        dr!xx_conto = lHlbcConto
+        dr!xx_codpaga = nHlbcCodpaga
+        dr!xx_coddest = nHlbcCoddest
+        dtt.Rows.Add(dr)
+        Return dr
+    End Function
+
+    ' False: checks the quantities to ship (from 0 to the residual of the order row, beyond it
+    ' with bBarcodeDerogaQta); True: drops the rows deleted. The rows stay in SELDOC for the caller.
+    Public Overridable Function HlbcSalva(ByVal bDelete As Boolean) As Boolean
+        Try
+            Dim dtt As DataTable = dsHlbc.Tables("SELDOC")
+            If bDelete Then dtt.AcceptChanges()
+            For Each dr As DataRow In dtt.Rows
+                If NTSCDec(dr!xx_quadaeva) < 0 OrElse (NTSCInt(dr!mo_numord) <> 0 AndAlso Not bBarcodeDerogaQta AndAlso NTSCDec(dr!xx_quadaeva) > NTSCDec(dr!xx_qtares)) Then
+                    ThrowRemoteEvent("E", "Articolo '" & NTSCStr(dr!mo_codart) & "': la quantità da evadere deve essere compresa fra 0 e la quantità residua.")
+                    Return False
+                End If
+            Next
+            bHlbcHasChanges = False
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ' The orders of the rows in SELDOC, as a condition on the order headers (testord).
+    Public Overridable Function HlbcGetWhereHltd() As String
+        Dim lst As New List(Of String)
+        For Each dr As DataRow In dsHlbc.Tables("SELDOC").Select("mo_numord <> 0")
+            Dim str As String = "(td_tipork = " & CStrSQL(dr!mo_tipork) & " AND td_anno = " & NTSCInt(dr!mo_anno) & " AND td_serie = " & CStrSQL(dr!mo_serie) & " AND td_numord = " & NTSCInt(dr!mo_numord) & ")"
+            If Not lst.Contains(str) Then lst.Add(str)
+        Next
+        Return If(lst.Count = 0, "1 = 0", String.Join(" OR ", lst))
+    End Function
+
+    ' Applies the reads of the saved barcode list nLista to SELDOC, as acquisitions or, with
+    ' bStorna, as deletions; reports the barcodes it does not know.
+    Public Overridable Function ControllaRigheBarcode(ByVal nLista As Integer, ByVal bStorna As Boolean) As Boolean
+        Try
+            Dim lstErr As New List(Of String)
+            For Each drL As DataRow In OpenRecordset(oCleComm, "SELECT lb_barcode, lb_quant FROM rlistbarc WHERE codditt = @p0 AND lb_numlist = @p1 ORDER BY lb_riga", oApp.Ditta, nLista).Rows
+                Dim nFase As Integer, dConf As Decimal
+                Dim strCodart As String = HlbcArticolo(NTSCStr(drL!lb_barcode), "B", nFase, dConf)
+                If strCodart Is Nothing Then
+                    lstErr.Add(NTSCStr(drL!lb_barcode))
+                Else
+                    HlbcMovimenta(strCodart, nFase, NTSCDec(drL!lb_quant) * If(bStorna, -1, 1))
+                End If
+            Next
+            If lstErr.Count > 0 Then ThrowRemoteEvent("E", "Barcode non trovati: " & String.Join(", ", lstErr))
+            Return lstErr.Count = 0
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ' Splits a file path in its folder and its name (a leading "?" of the name stays on it).
+    Public Overridable Sub SeparatePathAndFileName(ByVal strFile As String, ByRef strPath As String, ByRef strName As String)
+        Dim n As Integer = strFile.LastIndexOfAny(New Char() {"\"c, "/"c})
+        strPath = If(n < 0, "", strFile.Substring(0, n))
+        strName = strFile.Substring(n + 1)
+    End Sub
+
+    ' Reads the terminal file strTermFileName with the layout read by TerminaleLeggiCheck; each
+    ' row's quantity goes to SELDOC (bSeldoc: the only destination here) as a read of its article
+    ' would, and a row without order also takes the file's description, price, discounts and
+    ' delivery date. The rows that cannot be used are written to the log LogFileName.
+    Public Overridable Function TerminaleLeggiImportaFile(ByVal bSeldoc As Boolean) As Boolean
+        Try
+            If Not IO.File.Exists(strTermFileName) Then
+                ThrowRemoteEvent("E", "Il file '" & strTermFileName & "' non esiste.")
+                Return False
+            End If
+            Dim strRighe() As String = IO.File.ReadAllLines(strTermFileName)
+            If bTermDeleteAfter Then IO.File.Delete(strTermFileName)
+            LogFileName = IO.Path.ChangeExtension(strTermFileName, ".log")
+            Dim lstLog As New List(Of String)
+            Dim nfi As New Globalization.NumberFormatInfo With {.NumberDecimalSeparator = strTermDecimalSep, .NumberGroupSeparator = If(strTermDecimalSep = ",", ".", ",")}
+            Dim bSc() As Boolean = {bTermScont1, bTermScont2, bTermScont3, bTermScont4, bTermScont5, bTermScont6}
+            Dim nScPos() As Integer = {nTermScont1Pos, nTermScont2Pos, nTermScont3Pos, nTermScont4Pos, nTermScont5Pos, nTermScont6Pos}
+            Dim nScStart() As Integer = {nTermScont1Start, nTermScont2Start, nTermScont3Start, nTermScont4Start, nTermScont5Start, nTermScont6Start}
+            Dim nScStop() As Integer = {nTermScont1Stop, nTermScont2Stop, nTermScont3Stop, nTermScont4Stop, nTermScont5Stop, nTermScont6Stop}
+            Dim nScDiv() As Integer = {nTermDivScont1, nTermDivScont2, nTermDivScont3, nTermDivScont4, nTermDivScont5, nTermDivScont6}
+            For i As Integer = If(bTermIgnoreFirstRow, 1, 0) To strRighe.Length - 1
+                Dim strRiga As String = strRighe(i)
+                If strRiga.Trim = "" Then Continue For
+                Dim strCampi() As String = strRiga.Split(New String() {strTermFieldSep}, StringSplitOptions.None)
+                ' The field at position nPos of a separated file, or in columns nStart-nStop.
+                Dim Campo As Func(Of Integer, Integer, Integer, String) = Function(nPos, nStart, nStop) If(strTermFileType = "S",
+                    If(nPos >= 1 AndAlso nPos <= strCampi.Length, strCampi(nPos - 1), ""),
+                    If(nStart >= 1 AndAlso nStart <= strRiga.Length, Mid(strRiga, nStart, nStop - nStart + 1), "")).Trim
+                Dim Numero As Func(Of String, Integer, Decimal) = Function(strNum, nDiv) Decimal.Parse(strNum, Globalization.NumberStyles.Number, nfi) / If(nDiv = 0, 1, nDiv)
+                Try
+                    Dim strCod As String = Campo(nTermCodartPos, nTermCodartStart, nTermCodartStop)
+                    Dim nFase As Integer, dConf As Decimal
+                    Dim strCodart As String = HlbcArticolo(strCod, strTermTipoArt, nFase, dConf)
+                    If strCodart Is Nothing Then
+                        lstLog.Add("Riga " & (i + 1) & ": articolo '" & strCod & "' non trovato: " & strRiga)
+                        Continue For
+                    End If
+                    Dim dQuant As Decimal = If(bTermQuant, Numero(Campo(nTermQuantPos, nTermQuantStart, nTermQuantStop), nTermDivQuant), 1D) * If(bTermBarcodeConfez, dConf, 1D)
+                    If dQuant <= 0 Then
+                        lstLog.Add("Riga " & (i + 1) & ": quantità non valida: " & strRiga)
+                        Continue For
+                    End If
+                    Dim strDescr As String = If(bTermDescr, Campo(nTermDescrPos, nTermDescrStart, nTermDescrStop), "")
+                    Dim oPrezzo As Object = If(bTermPrezzi, Numero(Campo(nTermPrezziPos, nTermPrezziStart, nTermPrezziStop), nTermDivPrezzi), Nothing)
+                    Dim oSc(5) As Object
+                    For n As Integer = 0 To 5
+                        If bSc(n) Then oSc(n) = Numero(Campo(nScPos(n), nScStart(n), nScStop(n)), nScDiv(n))
+                    Next
+                    Dim oDatcons As Object = If(bTermDatcons, Date.ParseExact(Campo(nTermDatconsPos, nTermDatconsStart, nTermDatconsStop), {"dd/MM/yy", "dd/MM/yyyy"}, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None), Nothing)
+
+                    Dim dr As DataRow = HlbcMovimenta(strCodart, nFase, dQuant)
+                    If NTSCInt(dr!mo_numord) = 0 Then
+                        If strDescr <> "" Then dr!mo_descr = strDescr
+                        If oPrezzo IsNot Nothing Then dr!mo_prezzo = oPrezzo
+                        For n As Integer = 0 To 5
+                            If oSc(n) IsNot Nothing Then dr("mo_scont" & (n + 1)) = oSc(n)
+                        Next
+                        If oDatcons IsNot Nothing Then dr!mo_datcons = oDatcons
+                    End If
+                Catch ex As FormatException
+                    lstLog.Add("Riga " & (i + 1) & ": valore non valido: " & strRiga)
+                End Try
+            Next
+            IO.File.WriteAllLines(LogFileName, lstLog)
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
 #End Region
 
 End Class

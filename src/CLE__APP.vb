@@ -11,6 +11,10 @@ Public Class CLE__APP
     Public AscDir As String = ""
     Public InfoError As String = ""
     Public ErrorLogFile As String = ""
+    ' Display formats of quantities, unit prices and discounts.
+    Public FormatQta As String = "#,##0.00"
+    Public FormatPrzUn As String = "#,##0.00###"
+    Public FormatSconti As String = "0.00"
 
     Public Sub New(ByVal strDitta As String, ByVal strBaseDir As String)
         Ditta = strDitta

@@ -35,6 +35,19 @@ Public Module CLN__STD
         Return CInt(Math.Truncate(NTSCDec(obj)))
     End Function
 
+    ' Text as a quoted literal of an SQL (or DataTable) condition.
+    Public Function CStrSQL(ByVal obj As Object) As String
+        Return "'" & NTSCStr(obj).Replace("'", "''") & "'"
+    End Function
+
+    ' Greatest length of the series of a document or order.
+    Public Const SerieMaxLen As Integer = 3
+
+    ' Starts a program with its arguments, without waiting for it.
+    Public Sub NTSProcessStart(ByVal strProgramma As String, Optional ByVal strArgomenti As String = "")
+        Process.Start(strProgramma, strArgomenti)
+    End Sub
+
     '*-----------------------------------------
     '* Errors: shown through the form's application and written to the log
     '*-----------------------------------------

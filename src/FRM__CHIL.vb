@@ -17,6 +17,11 @@ Public Class FRM__CHIL
 
     Private bActivatedFirst As Boolean
 
+    ' The form sees the keys before its controls (e.g. a form's own shortcuts).
+    Public Sub New()
+        KeyPreview = True
+    End Sub
+
     ' Raised once, the first time the form is activated, after Load.
     Public Event ActivatedFirst(ByVal sender As Object, ByVal e As EventArgs)
 

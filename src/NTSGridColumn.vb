@@ -1,4 +1,5 @@
-' Column of an NTSGridView; NTSSetParamCMB shows a list of codes, NTSSetParamNUM a number.
+' Column of an NTSGridView; NTSSetParamCMB shows a list of codes, NTSSetParamNUM a number,
+' NTSSetParamDATA a date, NTSSetParamCHK a check box that stores its two codes.
 Public Class NTSGridColumn
     Inherits DevExpress.XtraGrid.Columns.GridColumn
 
@@ -12,7 +13,15 @@ Public Class NTSGridColumn
     Protected dttCombo As DataTable
     Protected strDisplayMember As String = ""
     Protected strValueMember As String = ""
+    Protected strChecked As String = ""
+    Protected strUnchecked As String = ""
     Private bEnabled As Boolean = True
+    ' Lookup table of the column's zoom, 0 for none; a phase column lists the phases of the
+    ' article in ArtiPerFase.
+    Public NTSTabe As Integer
+    Public ArtiPerFase As NTSGridColumn
+    ' A required column must have a value before its row is saved.
+    Public bRichiesto As Boolean
 
     Public Property Enabled As Boolean
         Get
@@ -40,7 +49,41 @@ Public Class NTSGridColumn
         Rebuild()
     End Sub
 
+    Public Overridable Sub NTSSetParamSTR(ByVal Menu As CLE__MENU, ByVal strCaption As String, ByVal nMaxLen As Integer, Optional ByVal bAcceptBlank As Boolean = False)
+        oMenu = Menu
+        strDescr = strCaption
+    End Sub
+
+    Public Overridable Sub NTSSetParamSTRTabe(ByVal Menu As CLE__MENU, ByVal strCaption As String, ByVal nTabe As Integer, Optional ByVal bZoomSoloCodici As Boolean = False)
+        NTSSetParamSTR(Menu, strCaption, 0)
+        NTSTabe = nTabe
+    End Sub
+
+    Public Overridable Sub NTSSetParamNUMTabe(ByVal Menu As CLE__MENU, ByVal strCaption As String, ByVal nTabe As Integer)
+        NTSSetParamNUM(Menu, strCaption, "0")
+        NTSTabe = nTabe
+    End Sub
+
+    Public Overridable Sub NTSSetParamDATA(ByVal Menu As CLE__MENU, ByVal strCaption As String, Optional ByVal bAcceptNull As Boolean = False)
+        NTSSetParamNUM(Menu, strCaption, "d")
+    End Sub
+
+    Public Overridable Sub NTSSetParamCHK(ByVal Menu As CLE__MENU, ByVal strCaption As String, ByVal strCheck As String, ByVal strUncheck As String)
+        oMenu = Menu
+        strDescr = strCaption
+        strChecked = strCheck
+        strUnchecked = strUncheck
+        Rebuild()
+    End Sub
+
+    Public Overridable Sub NTSSetRichiesto()
+        bRichiesto = True
+    End Sub
+
     Protected Overrides Function CreateGridColumn() As DataGridViewColumn
+        If strChecked <> "" Then
+            Return New DataGridViewCheckBoxColumn With {.TrueValue = strChecked, .FalseValue = strUnchecked}
+        End If
         If dttCombo IsNot Nothing Then
             Dim col As New DataGridViewComboBoxColumn
             col.DataSource = dttCombo

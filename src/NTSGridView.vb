@@ -11,6 +11,8 @@ Public Class NTSGridView
     Private bAllowInsert As Boolean = True
     Private bAllowUpdate As Boolean = True
     Private bAllowDelete As Boolean = True
+    ' Column of the rows that holds their background colour (ARGB), "" for none.
+    Private strColBackColor As String = ""
 
     Public Event NTSCellValueChanged(ByVal sender As Object, ByVal e As CellValueChangedEventArgs)
     Public Event NTSBeforeRowUpdate(ByVal sender As Object, ByVal e As RowAllowEventArgs)
@@ -67,11 +69,40 @@ Public Class NTSGridView
         Return GetFocusedDataRow()
     End Function
 
+    ' Each row is painted with the colour in its column strCol, once the column is there.
+    Public Sub AddColumnBackColor(ByVal strCol As String)
+        strColBackColor = strCol
+    End Sub
+
+    Protected Overrides Sub OnRowStyle(ByVal dr As DataRow, ByVal style As DataGridViewCellStyle)
+        If dr Is Nothing OrElse strColBackColor = "" OrElse Not dr.Table.Columns.Contains(strColBackColor) Then Return
+        If Not IsDBNull(dr(strColBackColor)) Then style.BackColor = Color.FromArgb(NTSCInt(dr(strColBackColor)))
+    End Sub
+
+    ' Deletes the focused row from its data, after asking when bChiedi; False when there is no
+    ' row or the user declines.
+    Public Function NTSDeleteRigaCorrente(ByVal dcSource As BindingSource, ByVal bChiedi As Boolean, ByVal oPar As Object) As Boolean
+        Dim dr As DataRow = NTSGetCurrentDataRow()
+        If dr Is Nothing Then Return False
+        If bChiedi AndAlso oMenu.App.MsgBoxInfoYesNo_DefNo("Eliminare la riga selezionata?") <> DialogResult.Yes Then Return False
+        dr.Delete()
+        Return True
+    End Function
+
     Protected Overrides Sub OnCellValueChanged(ByVal e As CellValueChangedEventArgs)
         RaiseEvent NTSCellValueChanged(Me, e)
     End Sub
 
+    ' A row with a required column empty is refused; otherwise the form checks it.
     Protected Overrides Sub OnValidateRow(ByVal e As RowAllowEventArgs)
+        Dim dr As DataRow = GetDataRow(e.RowHandle)
+        For Each col As NTSGridColumn In Columns.OfType(Of NTSGridColumn)
+            If dr IsNot Nothing AndAlso col.bRichiesto AndAlso dr.Table.Columns.Contains(col.FieldName) AndAlso NTSCStr(dr(col.FieldName)).Trim = "" Then
+                oMenu.App.MsgBoxErr(col.Caption & ": valore obbligatorio")
+                e.Allow = False
+                Return
+            End If
+        Next
         RaiseEvent NTSBeforeRowUpdate(Me, e)
     End Sub
 

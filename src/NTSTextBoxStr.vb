@@ -23,7 +23,15 @@ Public Class NTSTextBoxStr
         NTSTabe = nTabe
     End Sub
 
+    ' Enter confirms what was typed (Validating, then Validated unless refused) and keeps the
+    ' focus in the box, as the Enter of a barcode reader does.
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        If e.KeyData = Keys.Enter AndAlso Not Multiline Then
+            Dim ev As New System.ComponentModel.CancelEventArgs
+            OnValidating(ev)
+            If Not ev.Cancel Then OnValidated(EventArgs.Empty)
+            e.Handled = True
+        End If
         If e.KeyCode = Keys.F5 AndAlso NTSTabe <> 0 AndAlso TypeOf FindForm() Is FRM__CHIL Then CType(FindForm(), FRM__CHIL).NTSCallStandardZoom()
         MyBase.OnKeyDown(e)
     End Sub

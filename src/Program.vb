@@ -3,7 +3,8 @@ Imports System.Reflection
 
 ' Start: SytaVan.exe <FORM> [db=<file>] [ditta=<company>] [name=value ...]
 ' The name=value pairs fill the parameters that the calling program hands to the child; after
-' the child closes, the parameters it changed are printed as name=value.
+' the child closes, the parameters it changed are printed as name=value. A child opened as a
+' zoom takes the fields of CLE__PATB instead, and the rows it hands back are printed one a line.
 Public Module Program
 
     Public Function Main(ByVal args As String()) As Integer
@@ -15,6 +16,7 @@ Public Module Program
         Dim strDb As String = "SytaVan.db"
         Dim strDitta As String = "01"
         Dim oParam As New CLE__CLDP
+        Dim oPatb As New CLE__PATB
         For Each strArg As String In args.Skip(1)
             Dim n As Integer = strArg.IndexOf("="c)
             Dim strNome As String = If(n < 0, strArg, strArg.Substring(0, n))
@@ -23,7 +25,7 @@ Public Module Program
                 Case "db" : strDb = strVal
                 Case "ditta" : strDitta = strVal
                 Case Else
-                    If Not ImpostaCampo(oParam, strNome, strVal) Then
+                    If Not ImpostaCampo(oParam, strNome, strVal) AndAlso Not ImpostaCampo(oPatb, strNome, strVal) Then
                         Console.Error.WriteLine("Parametro sconosciuto: " & strNome)
                         Return 2
                     End If
@@ -31,6 +33,20 @@ Public Module Program
         Next
         Dim oApp As New CLE__APP(strDitta, AppDomain.CurrentDomain.BaseDirectory)
         Dim oMenu As New CLE__MENU(oApp, Path.GetFullPath(strDb))
+        ' A child opened as a zoom (its Init takes a CLE__PATB) hands back rows in oPatb.oParam.
+        Dim tp As Type = GetType(Program).Assembly.GetType("SytaVan." & args(0), False, True)
+        If tp IsNot Nothing AndAlso tp.GetMethod("Init").GetParameters.Any(Function(p) p.ParameterType Is GetType(CLE__PATB).MakeByRefType) Then
+            Dim frm As Object = Activator.CreateInstance(tp)
+            If Not frm.Init(oMenu, args(0), oPatb, strDitta) Then Return 1
+            CType(frm, Form).ShowDialog()
+            CType(frm, Form).Dispose()
+            If TypeOf oPatb.oParam Is DataTable Then
+                For Each dr As DataRow In CType(oPatb.oParam, DataTable).Rows
+                    Console.WriteLine(String.Join(vbTab, dr.Table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName & "=" & Convert.ToString(dr(c), Globalization.CultureInfo.InvariantCulture))))
+                Next
+            End If
+            Return 0
+        End If
         Dim oPrima As Dictionary(Of String, String) = Valori(oParam)
         If Not oMenu.RunChild("SytaVan", args(0), "", strDitta, "", "", oParam, "", True, True) Then Return 1
         For Each kv As KeyValuePair(Of String, String) In Valori(oParam)

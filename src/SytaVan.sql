@@ -16,3 +16,91 @@ CREATE TABLE regprog (
 -- Articles, warehouses, lots and locations (FRMMGHLLO, FRMDBLOMA).
 
 -- Orders, article barcodes and saved barcode lists (FRMVEHLBC).
+CREATE TABLE artico (
+  codditt   TEXT NOT NULL,
+  ar_codart TEXT NOT NULL,
+  ar_descr  TEXT NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, ar_codart)
+);
+
+-- Order headers (td_tipork R customer order, O supplier order, ...) and their rows.
+CREATE TABLE testord (
+  codditt    TEXT NOT NULL,
+  td_tipork  TEXT NOT NULL,
+  td_anno    INTEGER NOT NULL,
+  td_serie   TEXT NOT NULL DEFAULT ' ',
+  td_numord  INTEGER NOT NULL,
+  td_datord  DATETIME,
+  td_conto   INTEGER NOT NULL,
+  td_codpaga INTEGER NOT NULL DEFAULT 0,
+  td_coddest INTEGER NOT NULL DEFAULT 0,
+  td_valuta  INTEGER NOT NULL DEFAULT 0,
+  td_scorpo  TEXT NOT NULL DEFAULT 'N',
+  td_riferim TEXT NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, td_tipork, td_anno, td_serie, td_numord)
+);
+
+CREATE TABLE movord (
+  codditt       TEXT NOT NULL,
+  mo_tipork     TEXT NOT NULL,
+  mo_anno       INTEGER NOT NULL,
+  mo_serie      TEXT NOT NULL DEFAULT ' ',
+  mo_numord     INTEGER NOT NULL,
+  mo_riga       INTEGER NOT NULL,
+  mo_codart     TEXT NOT NULL,
+  mo_fase       INTEGER NOT NULL DEFAULT 0,
+  mo_descr      TEXT NOT NULL DEFAULT '',
+  mo_quant      DECIMAL NOT NULL DEFAULT 0,
+  mo_quaeva     DECIMAL NOT NULL DEFAULT 0,
+  mo_flevas     TEXT NOT NULL DEFAULT 'C',
+  mo_datcons    DATETIME,
+  mo_magaz      INTEGER NOT NULL DEFAULT 0,
+  mo_note       TEXT NOT NULL DEFAULT '',
+  mo_prezzo     DECIMAL NOT NULL DEFAULT 0,
+  mo_scont1     DECIMAL NOT NULL DEFAULT 0,
+  mo_scont2     DECIMAL NOT NULL DEFAULT 0,
+  mo_scont3     DECIMAL NOT NULL DEFAULT 0,
+  mo_scont4     DECIMAL NOT NULL DEFAULT 0,
+  mo_scont5     DECIMAL NOT NULL DEFAULT 0,
+  mo_scont6     DECIMAL NOT NULL DEFAULT 0,
+  mo_commeca    INTEGER NOT NULL DEFAULT 0,
+  mo_subcommeca TEXT NOT NULL DEFAULT '',
+  PRIMARY KEY (codditt, mo_tipork, mo_anno, mo_serie, mo_numord, mo_riga)
+);
+
+-- Barcodes of the articles: a read counts bc_quant pieces when the barcode carries a quantity.
+CREATE TABLE barcode (
+  codditt   TEXT NOT NULL,
+  bc_code   TEXT NOT NULL,
+  bc_codart TEXT NOT NULL,
+  bc_fase   INTEGER NOT NULL DEFAULT 0,
+  bc_quant  DECIMAL NOT NULL DEFAULT 1,
+  PRIMARY KEY (codditt, bc_code)
+);
+
+-- Article codes of the customers and suppliers (terminal files that name them).
+CREATE TABLE codarfo (
+  codditt    TEXT NOT NULL,
+  ca_conto   INTEGER NOT NULL,
+  ca_codarfo TEXT NOT NULL,
+  ca_codart  TEXT NOT NULL,
+  PRIMARY KEY (codditt, ca_conto, ca_codarfo)
+);
+
+-- Saved barcode lists and their reads.
+CREATE TABLE listbarc (
+  codditt    TEXT NOT NULL,
+  lb_numlist INTEGER NOT NULL,
+  lb_descr   TEXT NOT NULL DEFAULT '',
+  lb_data    DATETIME,
+  PRIMARY KEY (codditt, lb_numlist)
+);
+
+CREATE TABLE rlistbarc (
+  codditt    TEXT NOT NULL,
+  lb_numlist INTEGER NOT NULL,
+  lb_riga    INTEGER NOT NULL,
+  lb_barcode TEXT NOT NULL,
+  lb_quant   DECIMAL NOT NULL DEFAULT 1,
+  PRIMARY KEY (codditt, lb_numlist, lb_riga)
+);

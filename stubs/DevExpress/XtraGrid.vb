@@ -2,7 +2,8 @@
 ' DevExpress.XtraGrid: the grid control is a DataGridView that shows the rows of its DataSource
 ' (a DataTable, DataView or BindingSource over one); the view holds the columns and options,
 ' writes the edits back to the rows, offers a row for new entries, checks a changed row before
-' it is left, and tells its subclasses when a cell changes and when the focused row moves.
+' it is left, and tells its subclasses when a cell changes and when the focused row moves; it
+' follows the position of a BindingSource and lets subclasses colour the rows.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraGrid.Columns
@@ -241,6 +242,8 @@ Namespace XtraGrid.Views.Grid
                     RemoveHandler oGrid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
                     RemoveHandler oGrid.UserDeletingRow, AddressOf Grid_UserDeletingRow
                     RemoveHandler oGrid.Validating, AddressOf Grid_Validating
+                    RemoveHandler oGrid.CellFormatting, AddressOf Grid_CellFormatting
+                    RemoveHandler oGrid.CellContentClick, AddressOf Grid_CellContentClick
                 End If
                 oGrid = value
                 If oGrid IsNot Nothing Then
@@ -248,6 +251,8 @@ Namespace XtraGrid.Views.Grid
                     AddHandler oGrid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
                     AddHandler oGrid.UserDeletingRow, AddressOf Grid_UserDeletingRow
                     AddHandler oGrid.Validating, AddressOf Grid_Validating
+                    AddHandler oGrid.CellFormatting, AddressOf Grid_CellFormatting
+                    AddHandler oGrid.CellContentClick, AddressOf Grid_CellContentClick
                     SyncColumns()
                     SetDataSource(oGrid.DataSource)
                 End If
@@ -281,11 +286,46 @@ Namespace XtraGrid.Views.Grid
 
         Public Overrides Sub SetDataSource(ByVal value As Object)
             If oList IsNot Nothing Then RemoveHandler oList.ListChanged, AddressOf List_ListChanged
+            If TypeOf oList Is BindingSource Then RemoveHandler CType(oList, BindingSource).PositionChanged, AddressOf List_PositionChanged
             oList = Nothing
             If TypeOf value Is DataTable Then value = CType(value, DataTable).DefaultView
             If TypeOf value Is IBindingList Then oList = CType(value, IBindingList)
             If oList IsNot Nothing Then AddHandler oList.ListChanged, AddressOf List_ListChanged
+            If TypeOf oList Is BindingSource Then AddHandler CType(oList, BindingSource).PositionChanged, AddressOf List_PositionChanged
             LoadRows()
+        End Sub
+
+        ' The focused row follows the position of the BindingSource (its rows are the grid's, in order).
+        Private Sub List_PositionChanged(ByVal sender As Object, ByVal e As EventArgs)
+            Dim nPos As Integer = CType(oList, BindingSource).Position
+            If Not bLoading AndAlso nPos >= 0 AndAlso nPos <> FocusedRowHandle Then FocusedRowHandle = nPos
+        End Sub
+
+        ' A subclass may colour a row; with EnableAppearanceFocusedRow off the focused row keeps
+        ' its colours.
+        Protected Overridable Sub OnRowStyle(ByVal dr As DataRow, ByVal style As DataGridViewCellStyle)
+        End Sub
+
+        ' A click on a check box is committed at once, as the user sees it.
+        Private Sub Grid_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf oGrid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then oGrid.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End Sub
+
+        Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+            If e.RowIndex < 0 Then Return
+            ' A list shows the description of its code.
+            Dim colCmb As DataGridViewComboBoxColumn = TryCast(oGrid.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
+            If colCmb IsNot Nothing AndAlso TypeOf colCmb.DataSource Is DataTable AndAlso colCmb.DisplayMember <> "" Then
+                For Each drCod As DataRow In CType(colCmb.DataSource, DataTable).Select(colCmb.ValueMember & " = '" & Convert.ToString(e.Value).Replace("'", "''") & "'")
+                    e.Value = drCod(colCmb.DisplayMember)
+                    e.FormattingApplied = True
+                Next
+            End If
+            OnRowStyle(GetDataRow(e.RowIndex), e.CellStyle)
+            If Not OptionsSelection.EnableAppearanceFocusedRow Then
+                e.CellStyle.SelectionBackColor = e.CellStyle.BackColor
+                e.CellStyle.SelectionForeColor = e.CellStyle.ForeColor
+            End If
         End Sub
 
         ' The table whose rows are shown.
@@ -341,7 +381,10 @@ Namespace XtraGrid.Views.Grid
             For Each c As DataGridViewColumn In oGrid.Columns
                 If c.DataPropertyName <> "" AndAlso dr.Table.Columns.Contains(c.DataPropertyName) Then
                     If oGrid.IsCurrentCellInEditMode AndAlso oGrid.CurrentCell.RowIndex = r.Index AndAlso oGrid.CurrentCell.ColumnIndex = c.Index Then Continue For
-                    r.Cells(c.Index).Value = dr(c.DataPropertyName)
+                    Dim value As Object = dr(c.DataPropertyName)
+                    ' A check box with its own values shows them as checked or not.
+                    If TypeOf c Is DataGridViewCheckBoxColumn AndAlso CType(c, DataGridViewCheckBoxColumn).TrueValue IsNot Nothing Then value = Equals(value, CType(c, DataGridViewCheckBoxColumn).TrueValue)
+                    r.Cells(c.Index).Value = value
                 End If
             Next
             bLoading = bWasLoading
@@ -474,9 +517,12 @@ Namespace XtraGrid.Views.Grid
             Dim dtt As DataTable = DataTable
             Dim dr As DataRow = TryCast(r.Tag, DataRow)
             If dtt Is Nothing OrElse strField = "" OrElse Not dtt.Columns.Contains(strField) Then Return
-            Dim value As Object
+            Dim value As Object = r.Cells(e.ColumnIndex).Value
+            ' A check box with its own values stores them.
+            Dim colChk As DataGridViewCheckBoxColumn = TryCast(oGrid.Columns(e.ColumnIndex), DataGridViewCheckBoxColumn)
+            If colChk IsNot Nothing AndAlso colChk.TrueValue IsNot Nothing AndAlso TypeOf value Is Boolean Then value = If(CBool(value), colChk.TrueValue, colChk.FalseValue)
             Try
-                value = ConvertValue(r.Cells(e.ColumnIndex).Value, dtt.Columns(strField).DataType)
+                value = ConvertValue(value, dtt.Columns(strField).DataType)
             Catch ex As FormatException
                 FillRow(r)
                 Return
@@ -610,7 +656,8 @@ Namespace XtraGrid.Columns
         Private strName As String = ""
         Private strCaption As String = ""
         Private strFieldName As String = ""
-        Private bVisible As Boolean = True
+        ' A column is hidden until it is made visible, as in the designer code.
+        Private bVisible As Boolean
         Public Property View As GridView
         Public Property VisibleIndex As Integer
         Public Property FilterMode As ColumnFilterMode = ColumnFilterMode.Value
