@@ -476,12 +476,12 @@ Public Class CLEMGDOCU
                         Continue For
                     End If
                     Dim strDescr As String = If(bTermDescr, Campo(nTermDescrPos, nTermDescrStart, nTermDescrStop), "")
-                    Dim oPrezzo As Object = If(bTermPrezzi, Numero(Campo(nTermPrezziPos, nTermPrezziStart, nTermPrezziStop), nTermDivPrezzi), Nothing)
+                    Dim oPrezzo As Object = If(bTermPrezzi, CObj(Numero(Campo(nTermPrezziPos, nTermPrezziStart, nTermPrezziStop), nTermDivPrezzi)), Nothing)
                     Dim oSc(5) As Object
                     For n As Integer = 0 To 5
                         If bSc(n) Then oSc(n) = Numero(Campo(nScPos(n), nScStart(n), nScStop(n)), nScDiv(n))
                     Next
-                    Dim oDatcons As Object = If(bTermDatcons, Date.ParseExact(Campo(nTermDatconsPos, nTermDatconsStart, nTermDatconsStop), {"dd/MM/yy", "dd/MM/yyyy"}, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None), Nothing)
+                    Dim oDatcons As Object = If(bTermDatcons, CObj(Date.ParseExact(Campo(nTermDatconsPos, nTermDatconsStart, nTermDatconsStop), {"dd/MM/yy", "dd/MM/yyyy"}, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None)), Nothing)
 
                     Dim dr As DataRow = HlbcMovimenta(strCodart, nFase, dQuant)
                     If NTSCInt(dr!mo_numord) = 0 Then

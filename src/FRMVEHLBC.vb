@@ -404,13 +404,14 @@ Partial Public Class FRMVEHLBC
             End If
 
             Me.Cursor = Cursors.WaitCursor
-            ' The grid is detached while the import rewrites SELDOC and reattached after a
-            ' successful import.
+            ' The grid is detached while the import rewrites SELDOC and reattached afterwards,
+            ' also when the import fails (the rows are still there).
             grHlbc.DataSource = Nothing
 
             ' Every row is recoloured after the import because quantities and rows may have
             ' changed.
             If Not oCleDocu.TerminaleLeggiImportaFile(True) Then
+                grHlbc.DataSource = dcHlbc
                 Exit Sub
             End If
 

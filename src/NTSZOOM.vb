@@ -74,6 +74,20 @@ Public Class NTSZOOM
     ' Zooms by name: each reads its list, shows it and hands back the choice.
     Public Shared Sub ZoomStrIn(ByVal strZoom As String, ByVal strDitta As String, ByRef oPatb As CLE__PATB)
         Select Case strZoom.ToUpper
+            Case "ZOOMTESTORD"
+                ' Order headers matching the condition in strDescr; with nTipologia 1 the user
+                ' chooses several, one at a time, until the list is closed. oParam gets them.
+                Dim dtt As DataTable = OpenRecordset(oMenu.oCleComm, "SELECT td_numord, td_tipork, td_anno, td_serie, td_datord, td_conto, td_riferim FROM testord WHERE codditt = @p0" &
+                    If(oPatb.strDescr.Trim = "", "", " AND (" & oPatb.strDescr & ")") & " ORDER BY td_datord, td_numord", strDitta)
+                Dim dttScelti As DataTable = dtt.Clone
+                Do While dtt.Rows.Count > 0
+                    Dim dr As DataRow = Apri("Ordini", dtt)
+                    If dr Is Nothing Then Exit Do
+                    dttScelti.ImportRow(dr)
+                    dtt.Rows.Remove(dr)
+                    If oPatb.nTipologia <> 1 Then Exit Do
+                Loop
+                oPatb.oParam = dttScelti
             Case Else
                 oMenu.App.MsgBoxErr("Zoom '" & strZoom & "' non disponibile.")
         End Select
