@@ -1,8 +1,8 @@
 Imports DevExpress.XtraGrid.Views.Base
 
 ' View of an NTSGrid: it shows and edits the rows of the grid's DataSource and raises the NTS
-' events; NTSAllowInsert and NTSAllowDelete say whether the user may add and delete rows,
-' NTSAllowUpdate whether a changed row is checked (NTSBeforeRowUpdate) before it is left: the
+' events; NTSAllowInsert says whether the user may add rows, NTSAllowDelete whether
+' NTSDeleteRigaCorrente may delete them, NTSAllowUpdate whether a changed row is checked (NTSBeforeRowUpdate) before it is left: the
 ' columns' own settings say which cells may be edited.
 Public Class NTSGridView
     Inherits DevExpress.XtraGrid.Views.Grid.GridView
@@ -13,6 +13,8 @@ Public Class NTSGridView
     Private bAllowInsert As Boolean = True
     Private bAllowUpdate As Boolean = True
     Private bAllowDelete As Boolean = True
+    ' Column of the rows that holds their background colour (ARGB), "" for none.
+    Private strColBackColor As String = ""
 
     Public Event NTSCellValueChanged(ByVal sender As Object, ByVal e As CellValueChangedEventArgs)
     Public Event NTSBeforeRowUpdate(ByVal sender As Object, ByVal e As RowAllowEventArgs)
@@ -49,7 +51,6 @@ Public Class NTSGridView
         End Get
         Set(ByVal value As Boolean)
             bAllowDelete = value
-            SyncColumns()
         End Set
     End Property
 
@@ -59,22 +60,47 @@ Public Class NTSGridView
         End Get
     End Property
 
-    Public Overrides Sub SyncColumns()
-        If GridControl IsNot Nothing Then GridControl.AllowUserToDeleteRows = bAllowDelete
-        MyBase.SyncColumns()
-    End Sub
-
     ' The row of the DataSource under the focused grid row, Nothing when there is none.
     Public Function NTSGetCurrentDataRow() As DataRow
         Return GetFocusedDataRow()
+    End Function
+
+    ' Each row is painted with the colour in its column strCol, once the column is there.
+    Public Sub AddColumnBackColor(ByVal strCol As String)
+        strColBackColor = strCol
+    End Sub
+
+    Protected Overrides Sub OnRowStyle(ByVal dr As DataRow, ByVal style As DataGridViewCellStyle)
+        If dr Is Nothing OrElse strColBackColor = "" OrElse Not dr.Table.Columns.Contains(strColBackColor) Then Return
+        If Not IsDBNull(dr(strColBackColor)) Then style.BackColor = Color.FromArgb(NTSCInt(dr(strColBackColor)))
+    End Sub
+
+    ' Deletes the focused row from its data, after asking when bChiedi; False when there is no
+    ' row, deleting is not allowed or the user declines.
+    Public Function NTSDeleteRigaCorrente(ByVal dcSource As BindingSource, ByVal bChiedi As Boolean, ByVal oPar As Object) As Boolean
+        Dim dr As DataRow = NTSGetCurrentDataRow()
+        If dr Is Nothing OrElse Not bAllowDelete Then Return False
+        If bChiedi AndAlso oMenu.App.MsgBoxInfoYesNo_DefNo("Eliminare la riga selezionata?") <> DialogResult.Yes Then Return False
+        dr.Delete()
+        Return True
     End Function
 
     Protected Overrides Sub OnCellValueChanged(ByVal e As CellValueChangedEventArgs)
         RaiseEvent NTSCellValueChanged(Me, e)
     End Sub
 
+    ' A row with a required column empty is refused; otherwise the form checks it.
     Protected Overrides Sub OnValidateRow(ByVal e As RowAllowEventArgs)
-        If bAllowUpdate Then RaiseEvent NTSBeforeRowUpdate(Me, e)
+        If Not bAllowUpdate Then Return
+        Dim dr As DataRow = GetDataRow(e.RowHandle)
+        For Each col As NTSGridColumn In Columns.OfType(Of NTSGridColumn)
+            If dr IsNot Nothing AndAlso col.bRichiesto AndAlso dr.Table.Columns.Contains(col.FieldName) AndAlso NTSCStr(dr(col.FieldName)).Trim = "" Then
+                oMenu.App.MsgBoxErr(col.Caption & ": valore obbligatorio")
+                e.Allow = False
+                Return
+            End If
+        Next
+        RaiseEvent NTSBeforeRowUpdate(Me, e)
     End Sub
 
     Protected Overrides Sub OnFocusedRowChanged(ByVal e As FocusedRowChangedEventArgs)
