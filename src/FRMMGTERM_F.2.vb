@@ -23,7 +23,7 @@ Partial Public Class FRMMGTERM_F
             DittaCorrente = oApp.Ditta
         End If
 
-        strTipoDoc = ""
+        GctlTipoDoc = ""
 
         InitializeComponent()
         ' Must run after InitializeComponent, so the designer size becomes the smallest size the

@@ -325,23 +325,23 @@ Partial Public Class FRMMGTERM_F
     ''' Gives a newly named export column the next free position, so rows are numbered in the order
     ''' they are added.
     ''' </summary>
-    Public Overridable Sub grvExport_SOLNONEXCellValueChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles grvExport.SOLNONEXCellValueChanged
+    Public Overridable Sub grvExport_NTSCellValueChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles grvExport.NTSCellValueChanged
         Dim row() As DataRow
         Try
             If e.Column.Name = "xx_nomee" Then
                 ' Only a position that still reads "0" is numbered automatically. A position typed
                 ' by hand is kept when the column name changes later.
-                If NTSCStr(grvExport.SOLNONEXGetCurrentDataRow.Item("xx_pose")) = "0" Then
+                If NTSCStr(grvExport.NTSGetCurrentDataRow.Item("xx_pose")) = "0" Then
                     ' The MAX aggregate in the filter returns every row holding the highest
                     ' position, and row(0) is taken. With positions 1, 2 and 3 already set, the
                     ' new column gets 4. The row being edited still reads 0, so it never raises
                     ' the maximum.
                     row = oCleDocu.dttExport.Select("xx_pose = MAX(xx_pose)")
                     If row.Length <> 0 Then
-                        grvExport.SOLNONEXGetCurrentDataRow.Item("xx_pose") = NTSCInt(row(0).Item("xx_pose")) + 1
+                        grvExport.NTSGetCurrentDataRow.Item("xx_pose") = NTSCInt(row(0).Item("xx_pose")) + 1
                     Else
                         ' No row matched, as with an empty table, so numbering starts at 1.
-                        grvExport.SOLNONEXGetCurrentDataRow.Item("xx_pose") = 1
+                        grvExport.NTSGetCurrentDataRow.Item("xx_pose") = 1
                     End If
                 End If
             End If
@@ -353,12 +353,12 @@ Partial Public Class FRMMGTERM_F
     ''' <summary>
     ''' Blocks saving an export row whose column name is already configured in another row.
     ''' </summary>
-    Public Overridable Sub grvExport_SOLNONEXBeforeRowUpdate(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowAllowEventArgs) Handles grvExport.SOLNONEXBeforeRowUpdate
+    Public Overridable Sub grvExport_NTSBeforeRowUpdate(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowAllowEventArgs) Handles grvExport.NTSBeforeRowUpdate
         Try
-            If grvExport.SOLNONEXGetCurrentDataRow Is Nothing Then Exit Sub
+            If grvExport.NTSGetCurrentDataRow Is Nothing Then Exit Sub
             ' The row being saved matches its own name. A count above one means another export row
             ' already uses this column.
-            If oCleDocu.dttExport.Select("xx_nomee = '" & NTSCStr(grvExport.SOLNONEXGetCurrentDataRow.Item("xx_nomee")) & "'").Length > 1 Then
+            If oCleDocu.dttExport.Select("xx_nomee = '" & NTSCStr(grvExport.NTSGetCurrentDataRow.Item("xx_nomee")) & "'").Length > 1 Then
                 oApp.MsgBoxErr(oApp.Tr(Me, 129247856679599804, "La colonna selezionata è già stata configurata"))
                 ' Refusing the update keeps the row in edit, so the duplicate is never committed
                 ' to dttExport.
@@ -369,18 +369,18 @@ Partial Public Class FRMMGTERM_F
         End Try
     End Sub
 
-    Public Overridable Sub grvImport_SOLNONEXCellValueChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles grvImport.SOLNONEXCellValueChanged
+    Public Overridable Sub grvImport_NTSCellValueChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles grvImport.NTSCellValueChanged
         Dim row() As DataRow
         Try
             If e.Column.Name = "xx_nomei" Then
-                If NTSCStr(grvImport.SOLNONEXGetCurrentDataRow.Item("xx_posi")) = "0" Then
+                If NTSCStr(grvImport.NTSGetCurrentDataRow.Item("xx_posi")) = "0" Then
                     ' Same numbering rule as the export grid: the highest xx_posi plus one, or 1
                     ' when nothing matches.
                     row = oCleDocu.dttImport.Select("xx_posi = MAX(xx_posi)")
                     If row.Length <> 0 Then
-                        grvImport.SOLNONEXGetCurrentDataRow.Item("xx_posi") = NTSCInt(row(0).Item("xx_posi")) + 1
+                        grvImport.NTSGetCurrentDataRow.Item("xx_posi") = NTSCInt(row(0).Item("xx_posi")) + 1
                     Else
-                        grvImport.SOLNONEXGetCurrentDataRow.Item("xx_posi") = 1
+                        grvImport.NTSGetCurrentDataRow.Item("xx_posi") = 1
                     End If
                 End If
             End If
@@ -389,12 +389,12 @@ Partial Public Class FRMMGTERM_F
         End Try
     End Sub
 
-    Public Overridable Sub grvImport_SOLNONEXBeforeRowUpdate(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowAllowEventArgs) Handles grvImport.SOLNONEXBeforeRowUpdate
+    Public Overridable Sub grvImport_NTSBeforeRowUpdate(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowAllowEventArgs) Handles grvImport.NTSBeforeRowUpdate
         Try
-            If grvImport.SOLNONEXGetCurrentDataRow Is Nothing Then Exit Sub
+            If grvImport.NTSGetCurrentDataRow Is Nothing Then Exit Sub
             ' Import rows whose name is three spaces are left out of the count, so several blank
             ' rows may coexist. The export check has no such exception.
-            If oCleDocu.dttImport.Select("xx_nomei = '" & NTSCStr(grvImport.SOLNONEXGetCurrentDataRow.Item("xx_nomei")) & "' AND xx_nomei <> '   '").Length > 1 Then
+            If oCleDocu.dttImport.Select("xx_nomei = '" & NTSCStr(grvImport.NTSGetCurrentDataRow.Item("xx_nomei")) & "' AND xx_nomei <> '   '").Length > 1 Then
                 oApp.MsgBoxErr(oApp.Tr(Me, 129247859549186149, "La colonna selezionata è già stata configurata"))
                 e.Allow = False
             End If

@@ -49,7 +49,7 @@ Partial Public Class FRMMGTERM_F
 
 			' Picks the program run for the general exchange. Only one path is allowed, and the
 			' picker starts in oApp.CmbDir.
-			Dim FilOpe As New SOLNONEXOpenFileDialog
+			Dim FilOpe As New NTSOpenFileDialog
 			FilOpe.Multiselect = False
 			FilOpe.ShowHelp = False
 			FilOpe.Title = oApp.Tr(Me, 129247728571380702, "File da eseguire")
@@ -83,7 +83,7 @@ Partial Public Class FRMMGTERM_F
 
 			' Picks the text file for the general exchange. Text-file pickers start in
 			' oApp.AscDir, while program pickers start in oApp.CmbDir.
-			Dim FilOpe As New SOLNONEXOpenFileDialog
+			Dim FilOpe As New NTSOpenFileDialog
 			FilOpe.Multiselect = False
 			FilOpe.ShowHelp = False
       FilOpe.Title = oApp.Tr(Me, 129247728792619332, "File da acquisire")
@@ -113,7 +113,7 @@ Partial Public Class FRMMGTERM_F
 		Try
 
 			' Same as the general program picker, but it fills the import label.
-			Dim FilOpe As New SOLNONEXOpenFileDialog
+			Dim FilOpe As New NTSOpenFileDialog
 			FilOpe.Multiselect = False
 			FilOpe.ShowHelp = False
 			FilOpe.Title = oApp.Tr(Me, 129247728615152646, "File da eseguire")
@@ -142,7 +142,7 @@ Partial Public Class FRMMGTERM_F
 		Try
 
 			' Same as the general text-file picker, but it fills the import box.
-			Dim FilOpe As New SOLNONEXOpenFileDialog
+			Dim FilOpe As New NTSOpenFileDialog
 			FilOpe.Multiselect = False
 			FilOpe.ShowHelp = False
 			FilOpe.Title = oApp.Tr(Me, 129247729439682852, "File da acquisire")
@@ -172,8 +172,8 @@ Partial Public Class FRMMGTERM_F
 
       ' When the grid has no focused row, for example an empty list, the button does nothing
       ' instead of raising an error.
-      If grvImport.SOLNONEXGetCurrentDataRow() IsNot Nothing Then
-        grvImport.SOLNONEXGetCurrentDataRow().Delete()
+      If grvImport.NTSGetCurrentDataRow() IsNot Nothing Then
+        grvImport.NTSGetCurrentDataRow().Delete()
       End If
 
 		Catch Err As Exception
@@ -189,7 +189,7 @@ Partial Public Class FRMMGTERM_F
 		Try
 
 			' Same as the general program picker, but it fills the export label.
-			Dim FilOpe As New SOLNONEXOpenFileDialog
+			Dim FilOpe As New NTSOpenFileDialog
 			FilOpe.Multiselect = False
 			FilOpe.ShowHelp = False
       FilOpe.Title = oApp.Tr(Me, 128571255124531250, "File da eseguire")
@@ -218,7 +218,7 @@ Partial Public Class FRMMGTERM_F
 		Try
 
 			' Same as the general text-file picker, but it fills the export box.
-			Dim FilOpe As New SOLNONEXOpenFileDialog
+			Dim FilOpe As New NTSOpenFileDialog
 			FilOpe.Multiselect = False
 			FilOpe.ShowHelp = False
       FilOpe.Title = oApp.Tr(Me, 130086829084741925, "File da acquisire")
@@ -247,8 +247,8 @@ Partial Public Class FRMMGTERM_F
 		Try
 
       ' Same guard as the import list: with no focused row, nothing is deleted.
-      If grvExport.SOLNONEXGetCurrentDataRow() IsNot Nothing Then
-        grvExport.SOLNONEXGetCurrentDataRow().Delete()
+      If grvExport.NTSGetCurrentDataRow() IsNot Nothing Then
+        grvExport.NTSGetCurrentDataRow().Delete()
       End If
 
 		Catch Err As Exception

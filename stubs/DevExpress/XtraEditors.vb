@@ -64,6 +64,7 @@ Namespace XtraEditors.Repository
         Implements ISupportInitialize
 
         Protected oOwner As Control
+        Private nInit As Integer
         Public Property AutoHeight As Boolean = True
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearanceDisabled As New AppearanceObject
@@ -72,10 +73,19 @@ Namespace XtraEditors.Repository
             oOwner = owner
         End Sub
 
+        ' While the designer sets the editor up (BeginInit .. EndInit) it raises no change events.
+        Public ReadOnly Property IsLoading As Boolean
+            Get
+                Return nInit > 0
+            End Get
+        End Property
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            nInit += 1
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            nInit = Math.Max(0, nInit - 1)
         End Sub
     End Class
 
@@ -194,6 +204,10 @@ Namespace XtraEditors
                 Checked = value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso CBool(value)
             End Set
         End Property
+
+        Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
+            If Not Properties.IsLoading Then MyBase.OnCheckedChanged(e)
+        End Sub
     End Class
 
     Public Class ComboBoxEdit

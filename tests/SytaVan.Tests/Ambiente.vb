@@ -1,6 +1,9 @@
 Imports System.IO
 Imports SytaVan
 
+' The forms share one message loop: the test classes run one after the other.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' The program as the tests run it: a new database, the menu, and an application whose
 ' message boxes, input boxes and file dialogs are answered by the test.
 Public Class TestApp
