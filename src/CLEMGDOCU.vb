@@ -211,6 +211,198 @@ Public Class CLEMGDOCU
 
 #Region "Scheda di trasporto"
 
+    ' The calling program works on orders (BSORGSOR), not on delivery documents.
+    Public BORDINI As Boolean
+    ' Packages, quantity and gross weight of the document, and whether it holds CONAI articles.
+    Public dSctrColli, dSctrQuat, dSctrPeso As Decimal
+    Public bArtConai As Boolean
+    ' True once the form has loaded the sheet.
+    Public bSctrIsLoad As Boolean
+    ' The sheet (table SCHETRASP, one row at most) and the document header (TESTA) being edited.
+    Public dsSctr, dsSctrTesta As DataSet
+    Private strSctrDitta As String = ""
+
+    ' Columns of a party (comm, cari, prop) or place (lc, ls) that its type fills in.
+    Private ReadOnly strSctrCampi() As String = {"cod", "dest", "rs1", "rs2", "ind", "cap", "citt", "prov", "stat", "cf", "pi", "tel", "mail"}
+
+    ' Takes the sheet and header the caller handed in, with the descriptions shown beside codes.
+    Public Overridable Function SctrApri(ByVal strDitta As String, ByVal ds As DataSet, ByVal dsTesta As DataSet) As Boolean
+        Try
+            strSctrDitta = strDitta
+            dsSctr = ds
+            dsSctrTesta = dsTesta
+            Dim dtt As DataTable = dsSctr.Tables("SCHETRASP")
+            For Each strCol As String In {"xx_commstat", "xx_caristat", "xx_propstat", "xx_lcstat", "xx_lsstat", "xx_vettcod", "xx_riferim"}
+                If Not dtt.Columns.Contains(strCol) Then dtt.Columns.Add(strCol, GetType(String))
+            Next
+            If Not dtt.Columns.Contains("xx_datcomp") Then dtt.Columns.Add("xx_datcomp", GetType(Date))
+            For Each dr As DataRow In dtt.Rows
+                SctrDescrizioni(dr)
+            Next
+            AddHandler dtt.ColumnChanging, AddressOf SctrColumnChanging
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    Private Function SctrTesta() As DataRow
+        If dsSctrTesta Is Nothing OrElse dsSctrTesta.Tables("TESTA") Is Nothing OrElse dsSctrTesta.Tables("TESTA").Rows.Count = 0 Then Return Nothing
+        Return dsSctrTesta.Tables("TESTA").Rows(0)
+    End Function
+
+    Private Function SctrDescr(ByVal strSQL As String, ByVal oCod As Object) As String
+        Dim dtt As DataTable = OpenRecordset(oCleComm, strSQL, strSctrDitta, oCod)
+        Return If(dtt.Rows.Count = 0, "", NTSCStr(dtt.Rows(0)(0)))
+    End Function
+
+    Private Function SctrDescrStato(ByVal oCod As Object) As String
+        Return SctrDescr("SELECT tb_desstat FROM tabstat WHERE codditt = @p0 AND tb_codstat = @p1", NTSCStr(oCod))
+    End Function
+
+    ' Descriptions of the states and of the carrier, the document's reference and date.
+    Private Sub SctrDescrizioni(ByVal dr As DataRow)
+        For Each strGr As String In {"comm", "cari", "prop", "lc", "ls"}
+            dr("xx_" & strGr & "stat") = SctrDescrStato(dr("et_" & strGr & "stat"))
+        Next
+        dr!xx_vettcod = SctrDescr("SELECT tb_desvett FROM tabvett WHERE codditt = @p0 AND tb_codvett = @p1", NTSCInt(dr!et_vettcod))
+        Dim drT As DataRow = SctrTesta()
+        If drT Is Nothing Then Return
+        dr!xx_datcomp = drT!et_datdoc
+        dr!xx_riferim = If(BORDINI, "Ordine ", "Documento ") & NTSCStr(drT!et_tipork) & " n. " & NTSCStr(drT!et_numdoc) & If(NTSCStr(drT!et_serie).Trim = "", "", "/" & NTSCStr(drT!et_serie)) & If(IsDBNull(drT!et_datdoc), "", " del " & CDate(drT!et_datdoc).ToShortDateString)
+    End Sub
+
+    ' A new type fills its party or place in; a new state or carrier code brings its description.
+    Private Sub SctrColumnChanging(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
+        Dim strCol As String = e.Column.ColumnName.ToLower
+        If Not strCol.StartsWith("et_") OrElse NTSCStr(e.Row(e.Column)) = NTSCStr(e.ProposedValue) Then Return
+        If strCol = "et_vetttipo" Then
+            If SctrTesta() IsNot Nothing Then e.Row!et_vettcod = SctrTesta()(If(NTSCStr(e.ProposedValue) = "2", "et_vettor2", "et_vettor"))
+        ElseIf strCol = "et_vettcod" Then
+            e.Row!xx_vettcod = SctrDescr("SELECT tb_desvett FROM tabvett WHERE codditt = @p0 AND tb_codvett = @p1", NTSCInt(e.ProposedValue))
+            e.Row!et_vettalbo = SctrDescr("SELECT tb_albovett FROM tabvett WHERE codditt = @p0 AND tb_codvett = @p1", NTSCInt(e.ProposedValue))
+        ElseIf strCol.EndsWith("tipo") Then
+            SctrRiempi(e.Row, strCol.Substring(3, strCol.Length - 7), NTSCStr(e.ProposedValue))
+        ElseIf strCol.EndsWith("stat") AndAlso e.Row.Table.Columns.Contains("xx" & strCol.Substring(2)) Then
+            e.Row("xx" & strCol.Substring(2)) = SctrDescrStato(e.ProposedValue)
+        End If
+    End Sub
+
+    ' Fills code, destination and address of the party or place strGr from what its type names:
+    ' D, W, Z the company; C the document's account, X and Y the same at its destination 1 and 2;
+    ' F the invoicing account; 1 and 2 the document's carriers; M (manual) and N only clear the codes.
+    Private Sub SctrRiempi(ByVal dr As DataRow, ByVal strGr As String, ByVal strTipo As String)
+        Dim drT As DataRow = SctrTesta()
+        Dim dtt As DataTable
+        Select Case strTipo
+            Case "D", "W", "Z"
+                dtt = OpenRecordset(oCleComm, "SELECT 0 AS cod, 0 AS dest, dt_ragsoc AS rs1, dt_ragsoc2 AS rs2, dt_indir AS ind, dt_cap AS cap, dt_citta AS citt, dt_prov AS prov, dt_stato AS stat, dt_codfis AS cf, dt_pariva AS pi, dt_telef AS tel, dt_email AS mail FROM tabditt WHERE codditt = @p0", strSctrDitta)
+            Case "C", "X", "Y", "F"
+                If drT Is Nothing Then Return
+                Dim nDest As Integer = NTSCInt(drT(If(strTipo = "Y", "et_coddest2", "et_coddest")))
+                If strTipo = "C" OrElse strTipo = "F" Then nDest = 0
+                dtt = OpenRecordset(oCleComm, "SELECT an_conto AS cod, IFNULL(dd_coddest, 0) AS dest, IFNULL(dd_nomdest, an_descr1) AS rs1, IFNULL(dd_nomdest2, an_descr2) AS rs2, IFNULL(dd_inddest, an_indir) AS ind, IFNULL(dd_capdest, an_cap) AS cap, IFNULL(dd_locdest, an_citta) AS citt, IFNULL(dd_prodest, an_prov) AS prov, IFNULL(dd_stato, an_stato) AS stat, an_codfis AS cf, an_pariva AS pi, IFNULL(dd_telef, an_telef) AS tel, IFNULL(dd_email, an_email) AS mail " &
+                    "FROM anagra LEFT JOIN destdiv ON dd_conto = an_conto AND destdiv.codditt = anagra.codditt AND dd_coddest = @p2 WHERE anagra.codditt = @p0 AND an_conto = @p1", strSctrDitta, NTSCInt(drT(If(strTipo = "F", "et_contfatt", "et_conto"))), nDest)
+            Case "1", "2"
+                If drT Is Nothing Then Return
+                dtt = OpenRecordset(oCleComm, "SELECT tb_codvett AS cod, 0 AS dest, tb_desvett AS rs1, NULL AS rs2, tb_indvett AS ind, tb_capvett AS cap, tb_citvett AS citt, tb_provett AS prov, tb_statvett AS stat, tb_codfvett AS cf, tb_pivavett AS pi, tb_telvett AS tel, NULL AS mail FROM tabvett WHERE codditt = @p0 AND tb_codvett = @p1", strSctrDitta, NTSCInt(drT(If(strTipo = "2", "et_vettor2", "et_vettor"))))
+            Case Else
+                dtt = New DataTable
+                dtt.Columns.Add("cod").DefaultValue = 0
+                dtt.Columns.Add("dest").DefaultValue = 0
+                dtt.Rows.Add(dtt.NewRow)
+        End Select
+        If dtt.Rows.Count = 0 Then Return
+        For Each dc As DataColumn In dtt.Columns
+            Dim strCol As String = "et_" & strGr & dc.ColumnName
+            If dc.ColumnName = "cod" AndAlso Not dr.Table.Columns.Contains(strCol) Then strCol = "et_" & strGr & "conto"
+            If dr.Table.Columns.Contains(strCol) Then dr(strCol) = dtt.Rows(0)(dc)
+        Next
+    End Sub
+
+    ' Adds the document's sheet: its key from the header, the document's quantity and weight, the
+    ' city of the last sheet filled in, and the usual types, whose parties and places are filled in.
+    Public Overridable Function SctrNuovo() As Boolean
+        Try
+            Dim dtt As DataTable = dsSctr.Tables("SCHETRASP")
+            Dim dr As DataRow = dtt.NewRow
+            Dim drT As DataRow = SctrTesta()
+            For Each dc As DataColumn In dtt.Columns
+                If dc.DataType IsNot GetType(String) AndAlso dc.DataType IsNot GetType(Date) Then dr(dc) = 0
+                If dc.ColumnName.StartsWith("et_") AndAlso dc.DataType Is GetType(String) Then dr(dc) = ""
+            Next
+            For Each strKey As String In {"codditt", "et_tipork", "et_anno", "et_serie", "et_numdoc"}
+                If drT IsNot Nothing Then dr(strKey) = drT(strKey)
+            Next
+            dr!et_quant = dSctrQuat
+            dr!et_peso = dSctrPeso
+            Dim dttCitt As DataTable = OpenRecordset(oCleComm, "SELECT rp_valore FROM regprog WHERE codditt = ' ' AND rp_liv1 = 'BSVEBOLL' AND rp_liv2 = 'RECENT' AND rp_liv3 = '.' AND rp_chiave = @p0", "RecentCittàSchetrasp")
+            If dttCitt.Rows.Count > 0 Then dr!et_compcitt = dttCitt.Rows(0)(0)
+            dtt.Rows.Add(dr)
+            SctrDescrizioni(dr)
+            dr!et_vetttipo = "1"
+            dr!et_commtipo = "D"
+            dr!et_caritipo = "D"
+            dr!et_proptipo = "D"
+            dr!et_lctipo = "D"
+            dr!et_lstipo = "C"
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ' True when the sheet was added, deleted, or has a value that differs from the stored one.
+    Public Overridable Function SctrRecordIsChanged() As Boolean
+        For Each dr As DataRow In dsSctr.Tables("SCHETRASP").Rows
+            If dr.RowState = DataRowState.Added OrElse dr.RowState = DataRowState.Deleted Then Return True
+            If dr.RowState <> DataRowState.Modified Then Continue For
+            For Each dc As DataColumn In dr.Table.Columns
+                If Not dr(dc, DataRowVersion.Original).Equals(dr(dc, DataRowVersion.Current)) Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
+    ' Writes the sheet to the database, or removes it when it was deleted (bDelete: the form has
+    ' just removed it), and accepts the changes.
+    Public Overridable Function SctrSalva(ByVal bDelete As Boolean) As Boolean
+        Try
+            Dim dtt As DataTable = dsSctr.Tables("SCHETRASP")
+            Dim lCol As New List(Of String)
+            For Each dc As DataColumn In OpenRecordset(oCleComm, "SELECT * FROM schetrasp WHERE 0").Columns
+                If dtt.Columns.Contains(dc.ColumnName) Then lCol.Add(dc.ColumnName)
+            Next
+            For Each dr As DataRow In dtt.Rows
+                If dr.RowState = DataRowState.Unchanged Then Continue For
+                Dim v As DataRowVersion = If(dr.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)
+                Execute(oCleComm, "DELETE FROM schetrasp WHERE codditt = @p0 AND et_tipork = @p1 AND et_anno = @p2 AND et_serie = @p3 AND et_numdoc = @p4", dr("codditt", v), dr("et_tipork", v), dr("et_anno", v), dr("et_serie", v), dr("et_numdoc", v))
+                If dr.RowState = DataRowState.Deleted Then Continue For
+                Execute(oCleComm, "INSERT INTO schetrasp (" & String.Join(", ", lCol) & ") VALUES (" & String.Join(", ", lCol.Select(Function(c, i) "@p" & i)) & ")", lCol.Select(Function(c) dr(c)).ToArray)
+            Next
+            dtt.AcceptChanges()
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ' Gives the row at position nPos of the sheet filtered by strFilter back its stored values; a
+    ' row never saved goes away.
+    Public Overridable Function SctrRipristina(ByVal nPos As Integer, ByVal strFilter As String) As Boolean
+        Try
+            Dim dv As New DataView(dsSctr.Tables("SCHETRASP"), strFilter, "", DataViewRowState.CurrentRows)
+            If nPos >= 0 AndAlso nPos < dv.Count Then dv(nPos).Row.RejectChanges()
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
 #End Region
 
 #Region "Lotti, ubicazioni e matricole"

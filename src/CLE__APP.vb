@@ -11,6 +11,9 @@ Public Class CLE__APP
     Public AscDir As String = ""
     Public InfoError As String = ""
     Public ErrorLogFile As String = ""
+    ' Folder of the toolbar images, and the format of quantities.
+    Public ChildImageDir As String = ""
+    Public FormatQta As String = "#,##0.000"
 
     Public Sub New(ByVal strDitta As String, ByVal strBaseDir As String)
         Ditta = strDitta
@@ -20,6 +23,7 @@ Public Class CLE__APP
         AscDir = strBaseDir
         InfoError = "SytaVan"
         ErrorLogFile = Path.Combine(strBaseDir, "SytaVan.log")
+        ChildImageDir = Path.Combine(strBaseDir, "Images")
     End Sub
 
     ' The texts are in Italian already: the parts between "|" are values, kept as they are.

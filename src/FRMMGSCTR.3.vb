@@ -68,7 +68,7 @@ Partial Public Class FRMMGSCTR
         dsSctrTesta.AcceptChanges()
         If oCallParams.strNomProg = "BSVEBOLL" Then
             oCleDocu.BORDINI = False
-        ElseIf oCallParams.strNomProg = "BSVEBOLL" Then
+        ElseIf oCallParams.strNomProg = "BSORGSOR" Then
             oCleDocu.BORDINI = True
         End If
         oCleDocu.dSctrColli = oCallParams.dPar1

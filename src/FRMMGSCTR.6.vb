@@ -77,7 +77,7 @@ Partial Public Class FRMMGSCTR
       ' detached first and reattached afterwards.
       If dsSctr.Tables("SCHETRASP").Rows.Count = 1 Then
         bWasItAlone = True
-        SOLNONEXFormClearDataBinding(Me)
+        NTSFormClearDataBinding(Me)
       End If
       dcSctr.RemoveAt(dcSctr.Position)
       ' The removal is saved at once; there is no separate save step for a deletion.
@@ -85,7 +85,7 @@ Partial Public Class FRMMGSCTR
 
       ' After the last sheet is gone, SetStato(0) hides the tab control and top panel.
       If bWasItAlone Then
-        SOLNONEXFormAddDataBinding(dcSctr, Me)
+        NTSFormAddDataBinding(dcSctr, Me)
         bWasItAlone = False
         SetStato(0)
       End If
@@ -93,7 +93,7 @@ Partial Public Class FRMMGSCTR
     Catch ex As Exception
       ' Reattaches the bindings if the deletion fails after they were detached, so the form is not
       ' left unbound.
-      If bWasItAlone Then SOLNONEXFormAddDataBinding(dcSctr, Me)
+      If bWasItAlone Then NTSFormAddDataBinding(dcSctr, Me)
       GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
     End Try
   End Sub
@@ -113,30 +113,30 @@ Partial Public Class FRMMGSCTR
       ' loaded keeps its bindings while it is restored.
       If dsSctr.Tables("SCHETRASP").Rows.Count = 1 And dsSctr.Tables("SCHETRASP").Rows(0).RowState = DataRowState.Added Then
         bWasItAlone = True
-        SOLNONEXFormClearDataBinding(Me)
+        NTSFormClearDataBinding(Me)
       End If
 
       ' The current position and filter are passed along so the restore works on the row being
       ' shown.
       oCleDocu.SctrRipristina(dcSctr.Position, dcSctr.Filter)
       If bWasItAlone Then
-        SOLNONEXFormAddDataBinding(dcSctr, Me)
+        NTSFormAddDataBinding(dcSctr, Me)
         bWasItAlone = False
         SetStato(0)
       End If
 
     Catch ex As Exception
-      If bWasItAlone Then SOLNONEXFormAddDataBinding(dcSctr, Me)
+      If bWasItAlone Then NTSFormAddDataBinding(dcSctr, Me)
       GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
     End Try
   End Sub
 
   Public Overridable Sub tlbZoom_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
     Dim oCLE As New CLE__PATB
-    Dim oCtl As Control = SOLNONEXFindControlForZoom()
+    Dim oCtl As Control = NTSFindControlForZoom()
 
     Try
-      SOLNONEXCallStandardZoom()
+      NTSCallStandardZoom()
     Catch ex As Exception
       GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
     End Try

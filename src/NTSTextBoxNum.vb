@@ -15,6 +15,8 @@ Public Class NTSTextBoxNum
     ' article in ArtiPerFase.
     Public NTSTabe As Integer
     Public ArtiPerFase As Control
+    ' A destination box lists the destinations of the account in CliePerDestdiv.
+    Public CliePerDestdiv As Control
     Protected dMin As Decimal = Decimal.MinValue
     Protected dMax As Decimal = Decimal.MaxValue
 

@@ -80,11 +80,23 @@ Public Class NTSZOOM
     End Sub
 
     ' Zoom of a lookup table by its number; strFiltro narrows the list where the table needs it
-    ' (the article of a phase). The chosen code goes back in strIn.
+    ' (the article of a phase, the account of a destination). The chosen code goes back in strIn.
     Public Shared Function ZoomTabe(ByVal nTabe As Integer, ByVal strDitta As String, ByVal strFiltro As String) As Boolean
         Dim strTitolo As String
         Dim dtt As DataTable
         Select Case nTabe
+            Case 3
+                strTitolo = "Clienti/fornitori"
+                dtt = OpenRecordset(oMenu.oCleComm, "SELECT an_conto AS Codice, an_descr1 AS Descrizione, an_citta AS Località FROM anagra WHERE codditt = @p0 ORDER BY an_conto", strDitta)
+            Case 8
+                strTitolo = "Destinazioni diverse"
+                dtt = OpenRecordset(oMenu.oCleComm, "SELECT dd_coddest AS Codice, dd_nomdest AS Descrizione, dd_locdest AS Località FROM destdiv WHERE codditt = @p0 AND dd_conto = @p1 ORDER BY dd_coddest", strDitta, NTSCInt(strFiltro))
+            Case 264
+                strTitolo = "Stati"
+                dtt = OpenRecordset(oMenu.oCleComm, "SELECT tb_codstat AS Codice, tb_desstat AS Descrizione FROM tabstat WHERE codditt = @p0 ORDER BY tb_codstat", strDitta)
+            Case 304
+                strTitolo = "Vettori"
+                dtt = OpenRecordset(oMenu.oCleComm, "SELECT tb_codvett AS Codice, tb_desvett AS Descrizione FROM tabvett WHERE codditt = @p0 ORDER BY tb_codvett", strDitta)
             Case Else
                 oMenu.App.MsgBoxErr("Zoom della tabella " & nTabe & " non disponibile.")
                 Return False

@@ -1,0 +1,4 @@
+' Bar manager of the child forms' toolbars.
+Public Class NTSBarManager
+    Inherits DevExpress.XtraBars.BarManager
+End Class
