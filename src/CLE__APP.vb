@@ -11,7 +11,8 @@ Public Class CLE__APP
     Public AscDir As String = ""
     Public InfoError As String = ""
     Public ErrorLogFile As String = ""
-    ' Display formats of quantities, unit prices and discounts.
+    ' Folder of the toolbar images, and the display formats of quantities, unit prices and discounts.
+    Public ChildImageDir As String = ""
     Public FormatQta As String = "#,##0.000"
     Public FormatPrzUn As String = "#,##0.00###"
     Public FormatSconti As String = "0.00"
@@ -24,6 +25,7 @@ Public Class CLE__APP
         AscDir = strBaseDir
         InfoError = "SytaVan"
         ErrorLogFile = Path.Combine(strBaseDir, "SytaVan.log")
+        ChildImageDir = Path.Combine(strBaseDir, "Images")
     End Sub
 
     ' The texts are in Italian already: the parts between "|" are values, kept as they are.
