@@ -521,6 +521,95 @@ Public Class CLEMGDOCU
         End Try
     End Function
 
+    ' Production rows (FRMDBLOMA): the key under which the calling program stored them; materials
+    ' mode (else lots and serial numbers); lot codes of up to 50 characters; a lot on one row only.
+    Public lIITTartico As Integer
+    Public bModificaMateriali, bLottoNew, bLottoUnivoco As Boolean
+    ' Set by any change of the rows, cleared when they are loaded or saved.
+    Public bLomaHasChanges As Boolean
+    ' An article chosen for the caller.
+    Public strCodart As String = ""
+    Private dsLoma As DataSet
+    Private strLomaDitta As String = ""
+
+    ' Puts in ds the table TTARTICO: the rows stored under lIITTartico, in row order, with
+    ' xx_lottox the code of the lot ar_maxlotto.
+    Public Overridable Function LomaApri(ByVal strDitta As String, ByRef ds As DataSet) As Boolean
+        Try
+            strLomaDitta = strDitta
+            Dim dtt As DataTable = OpenRecordset(oCleComm, "SELECT ttartico.*, IFNULL(alo_lottox, '') AS xx_lottox FROM ttartico LEFT JOIN analotti ON analotti.codditt = ttartico.codditt AND alo_codart = ar_codart AND alo_lotto = ar_maxlotto " &
+                "WHERE ttartico.codditt = @p0 AND instid = @p1 ORDER BY CAST(ar_codvar2 AS INTEGER)", strDitta, lIITTartico)
+            dtt.TableName = "TTARTICO"
+            AddHandler dtt.ColumnChanged, Sub() bLomaHasChanges = True
+            If ds.Tables.Contains("TTARTICO") Then ds.Tables.Remove("TTARTICO")
+            ds.Tables.Add(dtt)
+            dsLoma = ds
+            bLomaHasChanges = False
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    Public Overridable Function LomaRecordIsChanged() As Boolean
+        Return bLomaHasChanges
+    End Function
+
+    ' Checks the rows added or changed, then writes them under lIITTartico (and removes the rows
+    ' deleted). A lot code typed in xx_lottox names a lot of the row's article, else the lot
+    ' ar_maxlotto gives the code; with bLottoUnivoco a lot goes on one row of its article only.
+    Public Overridable Function LomaSalva(ByVal bDelete As Boolean) As Boolean
+        Try
+            Dim dtt As DataTable = dsLoma.Tables("TTARTICO")
+            For Each dr As DataRow In dtt.Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
+                Dim bDigitato As Boolean = dr.RowState = DataRowState.Modified AndAlso NTSCStr(dr!xx_lottox) <> NTSCStr(dr("xx_lottox", DataRowVersion.Original)) AndAlso NTSCInt(dr!ar_maxlotto) = NTSCInt(dr("ar_maxlotto", DataRowVersion.Original))
+                Dim strLotto As String = If(bDigitato, NTSCStr(dr!xx_lottox).Trim, NTSCStr(NTSCInt(dr!ar_maxlotto)))
+                Dim dttLotto As DataTable = OpenRecordset(oCleComm, "SELECT alo_lotto, alo_lottox FROM analotti WHERE codditt = @p0 AND alo_codart = @p1 AND " & If(bDigitato, "alo_lottox", "alo_lotto") & " = @p2", strLomaDitta, NTSCStr(dr!ar_codart), If(bDigitato, CObj(strLotto), NTSCInt(strLotto)))
+                If dttLotto.Rows.Count > 0 Then
+                    dr!ar_maxlotto = dttLotto.Rows(0)!alo_lotto
+                    dr!xx_lottox = dttLotto.Rows(0)!alo_lottox
+                ElseIf strLotto <> "" AndAlso strLotto <> "0" Then
+                    ThrowRemoteEvent("E", "Articolo '" & NTSCStr(dr!ar_codart) & "': il lotto '" & strLotto & "' non esiste.")
+                    Return False
+                Else
+                    dr!ar_maxlotto = 0
+                    dr!xx_lottox = ""
+                End If
+                If bLottoUnivoco AndAlso NTSCInt(dr!ar_maxlotto) <> 0 AndAlso dtt.Select("ar_codart = " & CStrSQL(dr!ar_codart) & " AND ar_maxlotto = " & NTSCInt(dr!ar_maxlotto)).Length > 1 Then
+                    ThrowRemoteEvent("E", "Articolo '" & NTSCStr(dr!ar_codart) & "': il lotto '" & NTSCStr(dr!xx_lottox) & "' è già indicato su un'altra riga.")
+                    Return False
+                End If
+            Next
+            Dim lCol As List(Of String) = OpenRecordset(oCleComm, "SELECT * FROM ttartico WHERE 0").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToList
+            For Each dr As DataRow In dtt.Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent Or DataViewRowState.Deleted)
+                Dim v As DataRowVersion = If(dr.RowState = DataRowState.Added, DataRowVersion.Current, DataRowVersion.Original)
+                Execute(oCleComm, "DELETE FROM ttartico WHERE codditt = @p0 AND instid = @p1 AND ar_codvar2 = @p2", strLomaDitta, lIITTartico, dr("ar_codvar2", v))
+                If dr.RowState <> DataRowState.Deleted Then Execute(oCleComm, "INSERT INTO ttartico (" & String.Join(", ", lCol) & ") VALUES (" & String.Join(", ", lCol.Select(Function(c, i) "@p" & i)) & ")", lCol.Select(Function(c) dr(c)).ToArray)
+            Next
+            dtt.AcceptChanges()
+            bLomaHasChanges = False
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ' Gives the row at position nPos of the rows filtered by strFilter back its stored values; a
+    ' row never saved goes away.
+    Public Overridable Function LomaRipristina(ByVal nPos As Integer, ByVal strFilter As String) As Boolean
+        Try
+            Dim dv As New DataView(dsLoma.Tables("TTARTICO"), strFilter, "", DataViewRowState.CurrentRows)
+            If nPos >= 0 AndAlso nPos < dv.Count Then dv(nPos).Row.RejectChanges()
+            bLomaHasChanges = dsLoma.Tables("TTARTICO").GetChanges IsNot Nothing
+            Return True
+        Catch ex As Exception
+            ThrowRemoteEvent("E", ex.Message)
+            Return False
+        End Try
+    End Function
+
 #End Region
 
 #Region "Evasione ordini da barcode"

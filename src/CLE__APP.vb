@@ -49,9 +49,18 @@ Public Class CLE__APP
         Return MessageBox.Show(strMsg, "Domanda", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
     End Function
 
+    Public Overridable Function MsgBoxInfoYesNoCancel(ByVal strMsg As String) As DialogResult
+        Return MessageBox.Show(strMsg, "Domanda", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+    End Function
+
     ' Gives back what was typed, or "" when the box is cancelled.
     Public Overridable Function InputBoxNew(ByVal strPrompt As String, ByVal strDefault As String) As String
         Return InputBox(strPrompt, "SytaVan", strDefault)
+    End Function
+
+    ' The same box, for a value of a kind (strTipo "N": a number) that the caller checks itself.
+    Public Overridable Function InputBoxNew(ByVal strPrompt As String, ByVal strDefault As String, ByVal strTipo As String, ByVal bPar As Boolean) As String
+        Return InputBoxNew(strPrompt, strDefault)
     End Function
 
     ' Shows a zoom's list window; OK when a row was chosen.

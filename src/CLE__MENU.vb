@@ -46,6 +46,18 @@ Public Class CLE__MENU
         Return NTSCStr(dtt.Rows(0)!rp_valore)
     End Function
 
+    ' The record of a code in a table (strTipo "S": the whole row, in dtt); False when there is
+    ' none. ANADITAC: the company's further data, by company code.
+    Public Overridable Function ValCodiceDb(ByVal strCodice As String, ByVal strDitta As String, ByVal strTabella As String, ByVal strTipo As String, ByVal strDescr As String, ByRef dtt As DataTable, ByVal strPar7 As String, ByVal strPar8 As String, ByVal strPar9 As String) As Boolean
+        Select Case strTabella.ToUpper
+            Case "ANADITAC"
+                dtt = OpenRecordset(oCleComm, "SELECT * FROM anaditac WHERE codditt = @p0", strCodice)
+            Case Else
+                Return False
+        End Select
+        Return dtt.Rows.Count > 0
+    End Function
+
     '*-----------------------------------------
     '* Child programs: created by name, set up by Init, then shown
     '*-----------------------------------------

@@ -45,8 +45,9 @@ Public Module CLN__STD
         Return "'" & NTSCStr(obj).Replace("'", "''") & "'"
     End Function
 
-    ' Greatest length of the series of a document or order.
+    ' Greatest length of the series of a document or order, and of an article code.
     Public Const SerieMaxLen As Integer = 3
+    Public Const CodartMaxLen As Integer = 50
 
     ' Starts a program with its arguments, without waiting for it.
     Public Sub NTSProcessStart(ByVal strProgramma As String, Optional ByVal strArgomenti As String = "")

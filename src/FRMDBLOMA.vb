@@ -398,12 +398,12 @@ Partial Public Class FRMDBLOMA
                     ' Every pick after the first is split off the current row in turn. Example:
                     ' picks of 4, 3 and 3 on a row of 10 split off 3 and 3, leaving 4 for pick 0.
                     For nCnt As Integer = 1 To oListener.dttRkOut.Rows.Count - 1
-                        DividiRiga(grvLoma.NTSGetCurrentDataRow, CLN__STD.NTSCInt(oListener.dttRkOut.Rows(nCnt).Item("xx_qtaeva")))
+                        DividiRiga(grvLoma.NTSGetCurrentDataRow, CLN__STD.NTSCDec(oListener.dttRkOut.Rows(nCnt).Item("xx_qtaeva")))
                     Next
 
                     ' The first pick stays on the original row, with its lot and quantity.
                     grvLoma.NTSGetCurrentDataRow().Item("ar_maxlotto") = CLN__STD.NTSCInt(oListener.dttRkOut.Rows(0).Item("xx_lotto"))
-                    grvLoma.NTSGetCurrentDataRow.Item("ar_scomin") = CLN__STD.NTSCInt(oListener.dttRkOut.Rows(0).Item("xx_qtaeva"))
+                    grvLoma.NTSGetCurrentDataRow.Item("ar_scomin") = CLN__STD.NTSCDec(oListener.dttRkOut.Rows(0).Item("xx_qtaeva"))
 
                     ' If the save refuses the lot, the lot is set to 0 and saved again.
                     If Not Salva() Then
@@ -415,7 +415,7 @@ Partial Public Class FRMDBLOMA
                     ' appended by the split loop. Each one gets the lot and quantity of pick nCnt.
                     For nCnt As Integer = 1 To oListener.dttRkOut.Rows.Count - 1
                         dsLoma.Tables("TTARTICO").Rows(dsLoma.Tables("TTARTICO").Rows.Count - nCnt).Item("ar_maxlotto") = CLN__STD.NTSCInt(oListener.dttRkOut.Rows(nCnt).Item("xx_lotto"))
-                        dsLoma.Tables("TTARTICO").Rows(dsLoma.Tables("TTARTICO").Rows.Count - nCnt).Item("ar_scomin") = CLN__STD.NTSCInt(oListener.dttRkOut.Rows(nCnt).Item("xx_qtaeva"))
+                        dsLoma.Tables("TTARTICO").Rows(dsLoma.Tables("TTARTICO").Rows.Count - nCnt).Item("ar_scomin") = CLN__STD.NTSCDec(oListener.dttRkOut.Rows(nCnt).Item("xx_qtaeva"))
                         If Not Salva() Then
                             dsLoma.Tables("TTARTICO").Rows(dsLoma.Tables("TTARTICO").Rows.Count - nCnt).Item("ar_maxlotto") = 0
                             Salva()

@@ -24,6 +24,7 @@ Public Class FRM__CHIL
     Private ReadOnly lLegami As New List(Of Binding)
 
     Private bActivatedFirst As Boolean
+    Private ctlUltimo As Control
 
     ' The form sees the keys before its controls (e.g. a form's own shortcuts).
     Public Sub New()
@@ -125,13 +126,37 @@ Public Class FRM__CHIL
         Return True
     End Function
 
-    ' The control a zoom (F5) opens for: the focused one.
+    ' The control a zoom (F5) opens for: the focused one, or the one focused before a button
+    ' (a form's Zoom button takes the focus when clicked).
     Public Overridable Function NTSFindControlForZoom() As Control
         Dim ctl As Control = ActiveControl
         While TypeOf ctl Is ContainerControl AndAlso CType(ctl, ContainerControl).ActiveControl IsNot Nothing
             ctl = CType(ctl, ContainerControl).ActiveControl
         End While
-        Return ctl
+        Return If(TypeOf ctl Is ButtonBase, ctlUltimo, ctl)
+    End Function
+
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        SeguiFocus(Me)
+        MyBase.OnLoad(e)
+    End Sub
+
+    ' Keeps in ctlUltimo the last control other than a button that took the focus.
+    Private Sub SeguiFocus(ByVal ctlPadre As Control)
+        For Each ctl As Control In ctlPadre.Controls
+            If Not TypeOf ctl Is ButtonBase Then AddHandler ctl.GotFocus, Sub(s, ev) ctlUltimo = CType(s, Control)
+            SeguiFocus(ctl)
+        Next
+    End Sub
+
+    ' The zoom opened next starts from the value being typed.
+    Public Overridable Sub SetFastZoom(ByVal strValore As String, ByRef oPatb As CLE__PATB)
+        NTSZOOM.strIn = strValore
+    End Sub
+
+    ' Creates the child form strNomeForm of this program, for the caller to Init and show.
+    Public Overridable Function NTSNewFormModal(ByVal strNomeForm As String) As Object
+        Return Activator.CreateInstance(GetType(FRM__CHIL).Assembly.GetType("SytaVan." & strNomeForm, True, True))
     End Function
 
     ' Opens the zoom of the focused field's lookup table and puts the chosen code in the field;

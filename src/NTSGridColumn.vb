@@ -24,6 +24,8 @@ Public Class NTSGridColumn
     ' article in ArtiPerFase.
     Public NTSTabe As Integer
     Public ArtiPerFase As NTSGridColumn
+    ' Named zoom of the column (NTSZOOM.ZoomStrIn), "" for none.
+    Public NTSZoom As String = ""
     ' A required column must have a value before its row is saved.
     Public bRichiesto As Boolean
 
@@ -32,8 +34,10 @@ Public Class NTSGridColumn
             Return bEnabled
         End Get
         Set(ByVal value As Boolean)
+            ' The designer's edit options follow it, so a column enabled at run time can be edited.
             bEnabled = value
-            Sync()
+            OptionsColumn.AllowEdit = value
+            OptionsColumn.ReadOnly = Not value
         End Set
     End Property
 
@@ -94,6 +98,10 @@ Public Class NTSGridColumn
         strChecked = strCheck
         strUnchecked = strUncheck
         Rebuild()
+    End Sub
+
+    Public Overridable Sub NTSSetParamZoom(ByVal strZoom As String)
+        NTSZoom = strZoom
     End Sub
 
     Public Overridable Sub NTSSetRichiesto()

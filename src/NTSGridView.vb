@@ -75,6 +75,14 @@ Public Class NTSGridView
         If Not IsDBNull(dr(strColBackColor)) Then style.BackColor = Color.FromArgb(NTSCInt(dr(strColBackColor)))
     End Sub
 
+    ' Whether the changes of the focused row are to be saved: None when there are none (bChanged
+    ' False), else Yes, or what the user answers (Yes, No, Cancel) when bChiedi.
+    Public Function NTSSalvaRigaCorrente(ByVal dcSource As BindingSource, ByVal bChanged As Boolean, ByVal bChiedi As Boolean) As DialogResult
+        If Not bChanged Then Return DialogResult.None
+        If Not bChiedi Then Return DialogResult.Yes
+        Return oMenu.App.MsgBoxInfoYesNoCancel(strDescr & ": salvare le modifiche alla riga?")
+    End Function
+
     ' Deletes the focused row from its data, after asking when bChiedi; False when there is no
     ' row, deleting is not allowed or the user declines.
     Public Function NTSDeleteRigaCorrente(ByVal dcSource As BindingSource, ByVal bChiedi As Boolean, ByVal oPar As Object) As Boolean

@@ -88,6 +88,19 @@ Public Class NTSZOOM
                     If oPatb.nTipologia <> 1 Then Exit Do
                 Loop
                 oPatb.oParam = dttScelti
+            Case "ZOOMARTICO"
+                ZoomTabe(1, strDitta, "")
+            Case "ZOOMARTFASI"
+                ' The phases of the article in strTipo.
+                ZoomTabe(2, strDitta, oPatb.strTipo)
+            Case "ZOOMSCHEDEARTMATR"
+                ' Serial numbers in stock of the article in the warehouse and phases (from, to)
+                ' given in fields 1, 2, 19 and 20 of strTipo; strOut gets the chosen one, serial
+                ' number first, "" when none is chosen.
+                Dim f() As String = oPatb.strTipo.Split(";"c)
+                Dim dr As DataRow = Apri("Matricole dell'articolo " & f(1), OpenRecordset(oMenu.oCleComm, "SELECT am_matric, am_codart, am_magaz, am_fase FROM anamatr WHERE codditt = @p0 AND am_codart = @p1 AND am_magaz = @p2 AND am_fase BETWEEN @p3 AND @p4 AND am_esist > 0 ORDER BY am_matric",
+                    strDitta, f(1), NTSCInt(f(2)), NTSCInt(f(19)), NTSCInt(f(20))))
+                oPatb.strOut = If(dr Is Nothing, "", String.Join(";", dr.ItemArray.Select(AddressOf NTSCStr)))
             Case Else
                 oMenu.App.MsgBoxErr("Zoom '" & strZoom & "' non disponibile.")
         End Select

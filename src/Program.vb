@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' Start: SytaVan.exe <FORM> [db=<file>] [ditta=<company>] [doc=<type>/<year>/<series>/<number>] [name=value ...]
+' Start: SytaVan.exe <FORM> [db=<file>] [ditta=<company>] [doc=<type>/<year>/<series>/<number>] [strChiamante=<caller>] [name=value ...]
 ' The name=value pairs fill the parameters that the calling program hands to the child; doc=
 ' hands in, as a document program does, the document's transport sheet (ctlPar1) and header
 ' (ctlPar2). After the child closes, the parameters it changed are printed as name=value, and
@@ -21,6 +21,7 @@ Public Module Program
         Dim oParam As New CLE__CLDP
         Dim lHllo As New List(Of String())
         Dim oPatb As New CLE__PATB
+        Dim strChiamante As String = Nothing
         For Each strArg As String In args.Skip(1)
             Dim n As Integer = strArg.IndexOf("="c)
             Dim strNome As String = If(n < 0, strArg, strArg.Substring(0, n))
@@ -29,6 +30,7 @@ Public Module Program
                 Case "db" : strDb = strVal
                 Case "ditta" : strDitta = strVal
                 Case "doc" : strDoc = strVal.Split("/"c)
+                Case "strchiamante" : strChiamante = strVal
                 Case Else
                     If args(0).ToUpper = "FRMMGHLLO" Then
                         lHllo.Add({strNome, strVal})
@@ -60,7 +62,17 @@ Public Module Program
             oParam.ctlPar2 = Documento(oMenu, "TESTA", strDitta, strDoc)
         End If
         Dim oPrima As Dictionary(Of String, String) = Valori(oParam)
-        If Not oMenu.RunChild("SytaVan", args(0), "", strDitta, "", "", oParam, "", True, True) Then Return 1
+        If strChiamante IsNot Nothing Then
+            ' A caller that names itself to the child (FRMDBLOMA's strChiamante) creates it, as
+            ' RunChild does, and sets the name before showing it.
+            Dim frm As Object = Activator.CreateInstance(tp)
+            If Not frm.Init(oMenu, oParam, strDitta) Then Return 1
+            frm.strChiamante = strChiamante
+            CType(frm, Form).ShowDialog()
+            CType(frm, Form).Dispose()
+        ElseIf Not oMenu.RunChild("SytaVan", args(0), "", strDitta, "", "", oParam, "", True, True) Then
+            Return 1
+        End If
         For Each kv As KeyValuePair(Of String, String) In Valori(oParam)
             If oPrima(kv.Key) <> kv.Value Then Console.WriteLine(kv.Key & "=" & kv.Value)
         Next

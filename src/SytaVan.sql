@@ -119,6 +119,50 @@ CREATE TABLE lotcpro (
   PRIMARY KEY (codditt, lp_codart, lp_magaz, lp_fase, lp_lotto, lp_ubicaz)
 );
 
+-- Further data of the company: ac_lotti2 'S' lot codes of up to 50 characters (else 9).
+CREATE TABLE anaditac (
+  codditt   TEXT NOT NULL PRIMARY KEY,
+  ac_lotti2 TEXT DEFAULT 'N'
+);
+
+-- Serial numbers of the articles: warehouse and phase where each one is, in stock (1) or not (0).
+CREATE TABLE anamatr (
+  codditt   TEXT NOT NULL,
+  am_codart TEXT NOT NULL,
+  am_matric TEXT NOT NULL,
+  am_magaz  INTEGER NOT NULL DEFAULT 0,
+  am_fase   INTEGER NOT NULL DEFAULT 0,
+  am_esist  NUMERIC NOT NULL DEFAULT 0,
+  PRIMARY KEY (codditt, am_codart, am_matric)
+);
+
+-- Production rows that the calling program stores under a key (instid) for FRMDBLOMA: row
+-- (ar_codvar2), article, quantity (ar_scomin) and scrap (ar_scomax), lot (ar_maxlotto, an
+-- alo_lotto of analotti) and serial number (ar_desint), lot and serial required ('S'/'N'),
+-- unload row (ar_codvar1), warehouse (ar_sublotto), phase and its description (ar_codvar3,
+-- ar_formula), production unload 'G'/'T' (ar_perragg), row changed (ar_scosic), location.
+CREATE TABLE ttartico (
+  codditt     TEXT NOT NULL,
+  instid      INTEGER NOT NULL,
+  ar_codvar2  TEXT NOT NULL,
+  ar_codart   TEXT DEFAULT '',
+  ar_descr    TEXT DEFAULT '',
+  ar_scomin   NUMERIC DEFAULT 0,
+  ar_scomax   NUMERIC DEFAULT 0,
+  ar_maxlotto INTEGER DEFAULT 0,
+  ar_desint   TEXT DEFAULT '',
+  ar_inesaur  TEXT DEFAULT 'N',
+  ar_ripriord TEXT DEFAULT 'N',
+  ar_codvar1  TEXT DEFAULT '',
+  ar_sublotto INTEGER DEFAULT 0,
+  ar_codvar3  TEXT DEFAULT '',
+  ar_formula  TEXT DEFAULT '',
+  ar_perragg  TEXT DEFAULT 'T',
+  ar_scosic   NUMERIC DEFAULT 0,
+  ar_ubicaz   TEXT DEFAULT '',
+  PRIMARY KEY (codditt, instid, ar_codvar2)
+);
+
 -- Orders, article barcodes and saved barcode lists (FRMVEHLBC).
 
 -- Order headers (td_tipork R customer order, O supplier order, ...) and their rows.

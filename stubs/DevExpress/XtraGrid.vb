@@ -55,6 +55,13 @@ Namespace XtraGrid
             End Set
         End Property
 
+        ' The view the grid shows.
+        Public ReadOnly Property DefaultView As BaseView
+            Get
+                Return oMainView
+            End Get
+        End Property
+
         ' The rows to show; the main view reads them.
         Public Shadows Property DataSource As Object
             Get
@@ -447,7 +454,7 @@ Namespace XtraGrid.Views.Grid
                 Return ColumnOf(oGrid.CurrentCell.ColumnIndex)
             End Get
             Set(ByVal value As GridColumn)
-                If oGrid Is Nothing OrElse value Is Nothing OrElse value.GridColumnIndex < 0 Then Return
+                If oGrid Is Nothing OrElse value Is Nothing OrElse value.GridColumnIndex < 0 OrElse Not value.Visible Then Return
                 Dim nRow As Integer = If(oGrid.CurrentCell Is Nothing, 0, oGrid.CurrentCell.RowIndex)
                 If nRow < oGrid.Rows.Count Then oGrid.CurrentCell = oGrid.Rows(nRow).Cells(value.GridColumnIndex)
             End Set

@@ -90,6 +90,18 @@ Public Class Ambiente
         Next
     End Sub
 
+    ' Acts on the first window T that shows up (a modal child).
+    Public Shared Sub AllaFinestra(Of T As Form)(ByVal azione As Action(Of T))
+        Dim h As EventHandler = Nothing
+        h = Sub(s, e)
+                Dim frm As T = Application.OpenForms.OfType(Of T).FirstOrDefault
+                If frm Is Nothing OrElse Not frm.Visible Then Return
+                RemoveHandler Application.Idle, h
+                azione(frm)
+            End Sub
+        AddHandler Application.Idle, h
+    End Sub
+
     Public Function Sql(ByVal strSQL As String, ByVal ParamArray p As Object()) As DataTable
         Return OpenRecordset(Menu.oCleComm, strSQL, p)
     End Function

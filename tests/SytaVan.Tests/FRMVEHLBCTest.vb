@@ -36,18 +36,6 @@ Public Class FRMVEHLBCTest
         Ambiente.Attendi()
     End Sub
 
-    ' Acts on the first window T that shows up (a modal child).
-    Private Sub AllaFinestra(Of T As Form)(ByVal azione As Action(Of T))
-        Dim h As EventHandler = Nothing
-        h = Sub(s, e)
-                Dim frm As T = Application.OpenForms.OfType(Of T).FirstOrDefault
-                If frm Is Nothing OrElse Not frm.Visible Then Return
-                RemoveHandler Application.Idle, h
-                azione(frm)
-            End Sub
-        AddHandler Application.Idle, h
-    End Sub
-
     <Fact>
     Public Sub Apertura_RigheApertDelClienteColoratePerStato()
         Using amb As New Ambiente
@@ -214,11 +202,11 @@ Public Class FRMVEHLBCTest
             Execute(amb.Menu.oCleComm, "INSERT INTO listbarc VALUES ('01',7,'Mattina','2024-05-02')")
             Execute(amb.Menu.oCleComm, "INSERT INTO rlistbarc VALUES ('01',7,1,'8001',3),('01',7,2,'8003',2),('01',7,3,'9999',1)")
             Dim frm As FRMVEHLBC = Apri(amb)
-            AllaFinestra(Of FRMMGSELI)(Sub(f) f.cmdAnnulla.PerformClick())
+            Ambiente.AllaFinestra(Of FRMMGSELI)(Sub(f) f.cmdAnnulla.PerformClick())
             frm.cmdDaLista.PerformClick()
             Assert.Equal(3, frm.grvHlbc.RowCount)
 
-            AllaFinestra(Of FRMMGSELI)(Sub(f)
+            Ambiente.AllaFinestra(Of FRMMGSELI)(Sub(f)
                                            f.grListe.CurrentCell = f.grListe.Rows(0).Cells(0)
                                            f.cmdConferma.PerformClick()
                                        End Sub)
@@ -227,7 +215,7 @@ Public Class FRMVEHLBCTest
             Assert.Equal({"ART3", "3"}, {CStr(Riga(frm, 3)!mo_codart), CStr(Riga(frm, 3)!xx_status)})
             Assert.Equal("Barcode non trovati: 9999", amb.App.Errori.Last)
 
-            AllaFinestra(Of FRMMGSELI)(Sub(f)
+            Ambiente.AllaFinestra(Of FRMMGSELI)(Sub(f)
                                            f.grListe.CurrentCell = f.grListe.Rows(0).Cells(0)
                                            f.ckStorna.Checked = True
                                            f.cmdConferma.PerformClick()
