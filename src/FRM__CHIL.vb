@@ -161,11 +161,21 @@ Public Class FRM__CHIL
 
     ' Opens the zoom of the focused field's lookup table and puts the chosen code in the field;
     ' the list is narrowed by the article of a phase box or the account of a destination box.
+    ' In a grid, the focused column's named zoom.
     Public Overridable Sub NTSCallStandardZoom()
         Dim ctl As Control = NTSFindControlForZoom()
         Dim nTabe As Integer = 0
         Dim ctlArt As Control = Nothing
-        If TypeOf ctl Is NTSTextBoxStr Then
+        If TypeOf ctl Is NTSGrid Then
+            ' The named zoom of the focused grid column puts the chosen code in its cell.
+            Dim gv As NTSGridView = CType(CType(ctl, NTSGrid).DefaultView, NTSGridView)
+            Dim col As NTSGridColumn = TryCast(gv.FocusedColumn, NTSGridColumn)
+            If col Is Nothing OrElse col.NTSZoom = "" OrElse Not col.Enabled Then Return
+            NTSZOOM.strIn = NTSCStr(gv.EditingValue)
+            NTSZOOM.ZoomStrIn(col.NTSZoom, DittaCorrente, New CLE__PATB)
+            If NTSZOOM.strIn <> NTSCStr(gv.EditingValue) Then gv.SetFocusedRowCellValue(col, NTSZOOM.strIn)
+            Return
+        ElseIf TypeOf ctl Is NTSTextBoxStr Then
             nTabe = CType(ctl, NTSTextBoxStr).NTSTabe
             ctlArt = CType(ctl, NTSTextBoxStr).ArtiPerFase
         ElseIf TypeOf ctl Is NTSTextBoxNum Then

@@ -101,6 +101,10 @@ Public Class NTSZOOM
                 Dim dr As DataRow = Apri("Matricole dell'articolo " & f(1), OpenRecordset(oMenu.oCleComm, "SELECT am_matric, am_codart, am_magaz, am_fase FROM anamatr WHERE codditt = @p0 AND am_codart = @p1 AND am_magaz = @p2 AND am_fase BETWEEN @p3 AND @p4 AND am_esist > 0 ORDER BY am_matric",
                     strDitta, f(1), NTSCInt(f(2)), NTSCInt(f(19)), NTSCInt(f(20))))
                 oPatb.strOut = If(dr Is Nothing, "", String.Join(";", dr.ItemArray.Select(AddressOf NTSCStr)))
+            Case "ZOOMUBICAZ"
+                ' The locations where the warehouses keep stock.
+                Dim dr As DataRow = Apri("Ubicazioni", OpenRecordset(oMenu.oCleComm, "SELECT DISTINCT lp_ubicaz FROM lotcpro WHERE codditt = @p0 AND lp_ubicaz <> '' ORDER BY lp_ubicaz", strDitta))
+                If dr IsNot Nothing Then strIn = NTSCStr(dr(0))
             Case Else
                 oMenu.App.MsgBoxErr("Zoom '" & strZoom & "' non disponibile.")
         End Select

@@ -9,7 +9,7 @@ Public Class FRMDBLOMATest
         If amb.Sql("SELECT 1 FROM artico").Rows.Count = 0 Then Execute(amb.Menu.oCleComm, "INSERT INTO artico VALUES ('01','LOT1','Farina','S','N'), ('01','MATR1','Motore','N','N'), ('01','NOR1','Olio','N','N');" &
             "INSERT INTO artfasi VALUES ('01','NOR1',10,'Taglio'), ('01','NOR1',20,'Montaggio'); INSERT INTO tabmaga VALUES ('01',1,'Centrale');" &
             "INSERT INTO analotti (codditt, alo_codart, alo_lotto, alo_lottox) VALUES ('01','LOT1',1,'L-A'), ('01','LOT1',2,'L-B'), ('01','LOT1',3,'L-C');" &
-            "INSERT INTO lotcpro (codditt, lp_codart, lp_magaz, lp_fase, lp_lotto, lp_esist) VALUES ('01','LOT1',1,0,1,4), ('01','LOT1',1,0,2,8), ('01','LOT1',1,0,3,5);" &
+            "INSERT INTO lotcpro (codditt, lp_codart, lp_magaz, lp_fase, lp_lotto, lp_ubicaz, lp_esist) VALUES ('01','LOT1',1,0,1,'',4), ('01','LOT1',1,0,2,'',8), ('01','LOT1',1,0,3,'',5), ('01','NOR1',1,0,0,'B-02',2);" &
             "INSERT INTO anamatr VALUES ('01','MATR1','SN001',1,0,1), ('01','MATR1','SN002',1,0,1), ('01','MATR1','SN003',1,0,0);" &
             "INSERT INTO ttartico (codditt, instid, ar_codvar2, ar_codart, ar_descr, ar_scomin, ar_inesaur, ar_ripriord, ar_codvar1, ar_sublotto, ar_perragg) VALUES " &
             "('01',1,'1','LOT1','Farina',10,'S','N','1',1,'G'), ('01',1,'2','MATR1','Motore',1,'N','S','1',1,'G'), ('01',1,'3','NOR1','Olio',2,'N','N','2',1,'G')")
@@ -58,7 +58,11 @@ Public Class FRMDBLOMATest
             Assert.False(frm.grLoma.Rows(0).Cells("xx_lottox").ReadOnly)
             Assert.True(frm.grLoma.Rows(0).Cells("ar_desint").ReadOnly)
 
+            Assert.Equal(9, CType(frm.grLoma.Columns("xx_lottox"), DataGridViewTextBoxColumn).MaxInputLength)
+
+            Execute(amb.Menu.oCleComm, "INSERT INTO anaditac VALUES ('01','S')")
             frm = Apri(amb, True)
+            Assert.Equal(50, CType(frm.grLoma.Columns("xx_lottox"), DataGridViewTextBoxColumn).MaxInputLength)
             Assert.Equal("Modifica scarichi", frm.Text)
             Assert.False(frm.cmdLotti.Visible OrElse frm.cmdMatricole.Visible OrElse frm.cmdSpezzaLotto.Visible)
             Assert.True(frm.cmdZoom.Visible)
@@ -205,9 +209,14 @@ Public Class FRMDBLOMATest
             amb.App.Zoom.Enqueue("LOT1")
             frm.cmdZoom.PerformClick()
             Assert.Equal({"LOT1", "20"}, {Colonna(frm, "ar_codart")(2), Colonna(frm, "ar_codvar3")(2)})
+            ' The location column, once the user shows it, has its own zoom.
+            frm.ar_ubicaz.Visible = True
+            frm.grLoma.CurrentCell = frm.grLoma.Rows(2).Cells("ar_ubicaz")
+            amb.App.Zoom.Enqueue("B-02")
+            frm.cmdZoom.PerformClick()
             frm.cmdConferma.PerformClick()
             Assert.True(Chiusa(frm))
-            Assert.Equal("LOT1|20", String.Join("|", amb.Sql("SELECT ar_codart, ar_codvar3 FROM ttartico WHERE ar_codvar2 = '3'").Rows(0).ItemArray))
+            Assert.Equal("LOT1|20|B-02", String.Join("|", amb.Sql("SELECT ar_codart, ar_codvar3, ar_ubicaz FROM ttartico WHERE ar_codvar2 = '3'").Rows(0).ItemArray))
             Assert.Empty(amb.App.Errori)
         End Using
     End Sub
