@@ -28,6 +28,12 @@ Public Class CLEMGDOCU
         RaiseEvent RemoteEvent(Me, strTipoMsg, strMsg)
     End Sub
 
+    ' Inserts the row dr into the table strTabella, with the columns the two have in common.
+    Private Sub InserisciRiga(ByVal strTabella As String, ByVal dr As DataRow)
+        Dim lCol As List(Of String) = OpenRecordset(oCleComm, "SELECT * FROM " & strTabella & " WHERE 0").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).Where(Function(c) dr.Table.Columns.Contains(c)).ToList
+        Execute(oCleComm, "INSERT INTO " & strTabella & " (" & String.Join(", ", lCol) & ") VALUES (" & String.Join(", ", lCol.Select(Function(c, i) "@p" & i)) & ")", lCol.Select(Function(c) dr(c)).ToArray)
+    End Sub
+
 #Region "Layout del file terminale"
 
     ' Layout key ("Terminale" or "Terminale_<name>") and the program that owns the layouts.
@@ -371,16 +377,12 @@ Public Class CLEMGDOCU
     Public Overridable Function SctrSalva(ByVal bDelete As Boolean) As Boolean
         Try
             Dim dtt As DataTable = dsSctr.Tables("SCHETRASP")
-            Dim lCol As New List(Of String)
-            For Each dc As DataColumn In OpenRecordset(oCleComm, "SELECT * FROM schetrasp WHERE 0").Columns
-                If dtt.Columns.Contains(dc.ColumnName) Then lCol.Add(dc.ColumnName)
-            Next
             For Each dr As DataRow In dtt.Rows
                 If dr.RowState = DataRowState.Unchanged Then Continue For
                 Dim v As DataRowVersion = If(dr.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)
                 Execute(oCleComm, "DELETE FROM schetrasp WHERE codditt = @p0 AND et_tipork = @p1 AND et_anno = @p2 AND et_serie = @p3 AND et_numdoc = @p4", dr("codditt", v), dr("et_tipork", v), dr("et_anno", v), dr("et_serie", v), dr("et_numdoc", v))
                 If dr.RowState = DataRowState.Deleted Then Continue For
-                Execute(oCleComm, "INSERT INTO schetrasp (" & String.Join(", ", lCol) & ") VALUES (" & String.Join(", ", lCol.Select(Function(c, i) "@p" & i)) & ")", lCol.Select(Function(c) dr(c)).ToArray)
+                InserisciRiga("schetrasp", dr)
             Next
             dtt.AcceptChanges()
             Return True
@@ -581,11 +583,10 @@ Public Class CLEMGDOCU
                     Return False
                 End If
             Next
-            Dim lCol As List(Of String) = OpenRecordset(oCleComm, "SELECT * FROM ttartico WHERE 0").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToList
             For Each dr As DataRow In dtt.Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent Or DataViewRowState.Deleted)
                 Dim v As DataRowVersion = If(dr.RowState = DataRowState.Added, DataRowVersion.Current, DataRowVersion.Original)
                 Execute(oCleComm, "DELETE FROM ttartico WHERE codditt = @p0 AND instid = @p1 AND ar_codvar2 = @p2", strLomaDitta, lIITTartico, dr("ar_codvar2", v))
-                If dr.RowState <> DataRowState.Deleted Then Execute(oCleComm, "INSERT INTO ttartico (" & String.Join(", ", lCol) & ") VALUES (" & String.Join(", ", lCol.Select(Function(c, i) "@p" & i)) & ")", lCol.Select(Function(c) dr(c)).ToArray)
+                If dr.RowState <> DataRowState.Deleted Then InserisciRiga("ttartico", dr)
             Next
             dtt.AcceptChanges()
             bLomaHasChanges = False
