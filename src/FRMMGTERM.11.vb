@@ -1081,27 +1081,27 @@ Partial Public Class FRMMGTERM
         If ckSconto2.Checked Then
             oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont2", edDivSc2.Text, " ", "...", "...", "...")
         Else
-            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont2", "2", " ", "...", "...", "...")
+            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont2", "1", " ", "...", "...", "...")
         End If
         If ckSconto3.Checked Then
             oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont3", edDivSc3.Text, " ", "...", "...", "...")
         Else
-            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont3", "3", " ", "...", "...", "...")
+            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont3", "1", " ", "...", "...", "...")
         End If
         If ckSconto4.Checked Then
             oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont4", edDivSc4.Text, " ", "...", "...", "...")
         Else
-            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont4", "4", " ", "...", "...", "...")
+            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont4", "1", " ", "...", "...", "...")
         End If
         If ckSconto5.Checked Then
             oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont5", edDivSc5.Text, " ", "...", "...", "...")
         Else
-            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont5", "5", " ", "...", "...", "...")
+            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont5", "1", " ", "...", "...", "...")
         End If
         If ckSconto6.Checked Then
             oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont6", edDivSc6.Text, " ", "...", "...", "...")
         Else
-            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont6", "6", " ", "...", "...", "...")
+            oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont6", "1", " ", "...", "...", "...")
         End If
 
         ' Import01 is built only when an import file name is set. Row was filled by the import

@@ -772,7 +772,7 @@ Partial Public Class FRMMGTERM_F
             If ckSconto2.Checked Then
                 oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont2", edDivSc2.Text, " ", "...", "...", "...")
             Else
-                oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont2", "2", " ", "...", "...", "...")
+                oMenu.SaveSettingBus(oCleDocu.strTermPrgOwner, oCleDocu.strTermKey, ".", "TermDivScont2", "1", " ", "...", "...", "...")
             End If
 
 

@@ -78,6 +78,8 @@ Public Class FRMMGTERMTest
             Assert.True(frm.IsDisposed OrElse Not frm.Visible)
             ' Delimited mode clears the fixed positions, the start of the delivery date included.
             Assert.Equal("0", Valore(amb, "Terminale", "TermDatconsStart"))
+            ' An unused discount keeps the neutral divisor.
+            Assert.Equal("1", Valore(amb, "Terminale", "TermDivScont2"))
 
             frm = Apri(amb)
             Assert.Equal("/tmp/term.txt", frm.edNomeFile.Text)

@@ -85,6 +85,7 @@ Public Class FRMMGTERM_FTest
             Assert.Equal("3", Valore(amb, "TermDescrPos"))
             Assert.Equal(".", Valore(amb, "TermDecimalSep"))
             Assert.Equal("0", Valore(amb, "TermDatconsStart"))
+            Assert.Equal("1", Valore(amb, "TermDivScont2"))
             Assert.Equal("", Valore(amb, "Export01"))
         End Using
     End Sub
