@@ -751,11 +751,12 @@ Public Class CLEMGDOCU
         Dim dtt As DataTable = dsHlbc.Tables("SELDOC")
         Dim drs() As DataRow = dtt.Select("mo_codart = " & CStrSQL(strCodart) & " AND mo_fase = " & nFase & " AND mo_numord = 0")
         If drs.Length > 0 Then Return drs(0)
-        Dim dttArt As DataTable = OpenRecordset(oCleComm, "SELECT ar_descr FROM artico WHERE codditt = @p0 AND ar_codart = @p1", oApp.Ditta, strCodart)
+        Dim dttArt As DataTable = Nothing
+        Dim bArt As Boolean = Artico_Validated(strCodart, dttArt)
         Dim dr As DataRow = dtt.NewRow
         dr!mo_codart = strCodart
         dr!mo_fase = nFase
-        dr!mo_descr = If(dttArt.Rows.Count > 0, dttArt.Rows(0)!ar_descr, "")
+        dr!mo_descr = If(bArt, dttArt.Rows(0)!ar_descr, "")
         dr!mo_tipork = " "
         dr!mo_anno = 0
         dr!mo_serie = " "
