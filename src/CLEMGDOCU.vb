@@ -56,7 +56,7 @@ Public Class CLEMGDOCU
     Public dttImport As DataTable
 
     ' Export file (setting Export01)
-    Public bTermExecuteE, bTermSilentE, bGeneraTracE, bTermShowLogErrE, bMatricE, bTagliaE, bTipoRigaE As Boolean
+    Public bTermExecuteE, bTermSilentE, bGeneraTracE, bTermShowLogErrE, bMatricE, bTagliaE, bTipoRigaE, bRimuoviVbcrlfE As Boolean
     Public strTermCommandE, strTermFileNameE, strTermFileTypeE, strTermFieldSepE As String
     Public lMatricE, lQtaMatrE, lTagliaE, lQtaTagliaE As Integer
     Public dttExport As DataTable
@@ -162,6 +162,7 @@ Public Class CLEMGDOCU
             lTagliaE = NTSCInt(HE(12, "1"))
             lQtaTagliaE = NTSCInt(HE(13, "1"))
             bTipoRigaE = NTSCInt(HE(14, "0")) <> 0
+            bRimuoviVbcrlfE = NTSCInt(HE(15, "-1")) <> 0
             dttExport = TabellaColonne("e", HE(16, ""))
             Return True
         Catch ex As Exception
@@ -183,7 +184,7 @@ Public Class CLEMGDOCU
                 If f.Length >= 4 Then dtt.Rows.Add(f(0), NTSCInt(f(1)), NTSCInt(f(2)), NTSCInt(f(3)))
             Next
         End If
-        dtt.AcceptChanges()
+        ' The rows stay new: Mono's Select("x = MAX(x)") reads unchanged rows' original values only.
         Return dtt
     End Function
 

@@ -378,6 +378,7 @@ Partial Public Class FRMMGTERM
       CType(edQtaTagliaE, TextEdit).Text = CLN__STD.NTSCStr(oCleDocu.lQtaTagliaE)
 
       CType(ckTipoRigaE, CheckEdit).Checked = oCleDocu.bTipoRigaE
+      CType(ckRimuoviVbcrlf, CheckEdit).Checked = oCleDocu.bRimuoviVbcrlfE
 
       ' The grid is bound through dcExport to oCleDocu.dttExport, which is the same table the
       ' export handlers query.

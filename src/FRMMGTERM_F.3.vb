@@ -354,6 +354,7 @@ Partial Public Class FRMMGTERM_F
                 End If
                 edSepFieldE.Text = oCleDocu.strTermFieldSepE
                 ckTipoRigaE.Checked = oCleDocu.bTipoRigaE
+                ckRimuoviVbcrlf.Checked = oCleDocu.bRimuoviVbcrlfE
 
                 ' As with import, the export grid shows oCleDocu.dttExport through dcExport.
                 dcExport.DataSource = oCleDocu.dttExport

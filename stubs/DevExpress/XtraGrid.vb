@@ -251,6 +251,7 @@ Namespace XtraGrid.Views.Grid
                     RemoveHandler oGrid.Validating, AddressOf Grid_Validating
                     RemoveHandler oGrid.CellFormatting, AddressOf Grid_CellFormatting
                     RemoveHandler oGrid.CellContentClick, AddressOf Grid_CellContentClick
+                    RemoveHandler oGrid.EditingControlShowing, AddressOf Grid_EditingControlShowing
                 End If
                 oGrid = value
                 If oGrid IsNot Nothing Then
@@ -259,6 +260,7 @@ Namespace XtraGrid.Views.Grid
                     AddHandler oGrid.Validating, AddressOf Grid_Validating
                     AddHandler oGrid.CellFormatting, AddressOf Grid_CellFormatting
                     AddHandler oGrid.CellContentClick, AddressOf Grid_CellContentClick
+                    AddHandler oGrid.EditingControlShowing, AddressOf Grid_EditingControlShowing
                     SyncColumns()
                     SetDataSource(oGrid.DataSource)
                 End If
@@ -329,6 +331,13 @@ Namespace XtraGrid.Views.Grid
         ' A click on a check box is committed at once, as the user sees it.
         Private Sub Grid_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
             If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf oGrid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then oGrid.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End Sub
+
+        ' A list opens on the entry of its cell (Mono's editor keeps the last one chosen).
+        Private Sub Grid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
+            Dim cb As ComboBox = TryCast(e.Control, ComboBox)
+            If cb Is Nothing OrElse cb.ValueMember = "" Then Return
+            If IsDBNull(oGrid.CurrentCell.Value) OrElse oGrid.CurrentCell.Value Is Nothing Then cb.SelectedIndex = -1 Else cb.SelectedValue = oGrid.CurrentCell.Value
         End Sub
 
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
@@ -538,6 +547,13 @@ Namespace XtraGrid.Views.Grid
             Dim dr As DataRow = TryCast(r.Tag, DataRow)
             If dtt Is Nothing OrElse strField = "" OrElse Not dtt.Columns.Contains(strField) Then Return
             Dim value As Object = r.Cells(e.ColumnIndex).Value
+            ' A list gives back the description chosen: the row stores its code.
+            Dim colCmb As DataGridViewComboBoxColumn = TryCast(oGrid.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
+            If colCmb IsNot Nothing AndAlso TypeOf colCmb.DataSource Is DataTable AndAlso colCmb.DisplayMember <> "" Then
+                For Each drCod As DataRow In CType(colCmb.DataSource, DataTable).Select(colCmb.DisplayMember & " = '" & Convert.ToString(value).Replace("'", "''") & "'")
+                    value = drCod(colCmb.ValueMember)
+                Next
+            End If
             ' A check box with its own values stores them.
             Dim colChk As DataGridViewCheckBoxColumn = TryCast(oGrid.Columns(e.ColumnIndex), DataGridViewCheckBoxColumn)
             If colChk IsNot Nothing AndAlso colChk.TrueValue IsNot Nothing AndAlso TypeOf value Is Boolean Then value = If(CBool(value), colChk.TrueValue, colChk.FalseValue)

@@ -11,11 +11,15 @@ Public Class FRMMGTERMTest
         Return If(dtt.Rows.Count = 0, Nothing, NTSCStr(dtt.Rows(0)(0)))
     End Function
 
-    ' Chooses a column in the row for new entries of a column grid, as the user does.
-    Friend Shared Sub ScegliColonna(ByVal gr As NTSGrid, ByVal strCol As String, ByVal strCod As String)
+    ' Chooses a column from the list in the row for new entries of a column grid, by the text
+    ' it shows, as the user does.
+    Friend Shared Sub ScegliColonna(ByVal gr As NTSGrid, ByVal strCol As String, ByVal strDescr As String)
         gr.Focus()
         gr.CurrentCell = gr.Rows(gr.Rows.Count - 1).Cells(strCol)
-        gr.CurrentCell.Value = strCod
+        gr.BeginEdit(True)
+        Dim cb As ComboBox = CType(gr.EditingControl, ComboBox)
+        cb.SelectedIndex = cb.FindStringExact(strDescr)
+        gr.EndEdit()
         Ambiente.Attendi()
     End Sub
 
@@ -66,12 +70,13 @@ Public Class FRMMGTERMTest
             frm.ckDatcons.Checked = True
             frm.edPosDatcons.Text = "4"
             frm.edNomeFileI.Text = "imp.txt"
-            ScegliColonna(frm.grImport, "xx_nomei", "art")
-            ScegliColonna(frm.grImport, "xx_nomei", "qta")
+            ScegliColonna(frm.grImport, "xx_nomei", "Articolo")
+            ScegliColonna(frm.grImport, "xx_nomei", "Quantità")
             LasciaRiga(frm.grImport)
             frm.edNomeFileE.Text = "exp.txt"
-            ScegliColonna(frm.grExport, "xx_nomee", "art")
+            ScegliColonna(frm.grExport, "xx_nomee", "Articolo")
             LasciaRiga(frm.grExport)
+            frm.ckRimuoviVbcrlf.Checked = False
             frm.cmdOk.PerformClick()
             Ambiente.Attendi()
             Assert.Empty(amb.App.Errori)
@@ -93,6 +98,7 @@ Public Class FRMMGTERMTest
             Assert.Equal({1, 2}, frm.oCleDocu.dttImport.Select("", "xx_posi").Select(Function(r) CInt(r!xx_posi)))
             Assert.Equal("exp.txt", frm.edNomeFileE.Text)
             Assert.Equal(1, frm.oCleDocu.dttExport.Rows.Count)
+            Assert.False(frm.ckRimuoviVbcrlf.Checked)
         End Using
     End Sub
 
@@ -168,18 +174,22 @@ Public Class FRMMGTERMTest
     End Sub
 
     <Fact>
-    Public Sub Griglie_NumeranoLaPosizioneERifiutanoLaColonnaGiaConfigurata()
+    Public Sub Griglie_NumeranoDopoLeRigheSalvateERifiutanoLaColonnaGiaConfigurata()
         Using amb As New Ambiente
+            amb.Menu.SaveSettingBus("BSVEBOLL", "Terminale", ".", "Export01", "0||0|exp.txt|0|0|S|;|0|1|1|0|1|1|0|0|art-1-0-1$qta-2-0-1", " ", "...", "...", "...")
             Dim frm As FRMMGTERM = Apri(amb)
             frm.tcImport.SelectedTabPageIndex = 1
-            ScegliColonna(frm.grExport, "xx_nomee", "art")
-            Assert.Equal(1, frm.grvExport.NTSGetCurrentDataRow()!xx_pose)
-            ScegliColonna(frm.grExport, "xx_nomee", "qta")
-            Assert.Equal(2, frm.grvExport.NTSGetCurrentDataRow()!xx_pose)
-            ScegliColonna(frm.grExport, "xx_nomee", "art")
+            ScegliColonna(frm.grExport, "xx_nomee", "Descrizione")
+            ScegliColonna(frm.grExport, "xx_nomee", "Colli")
+            Assert.Equal({"art1", "qta2", "des3", "col4"}, frm.oCleDocu.dttExport.Select("", "xx_pose").Select(Function(r) CStr(r!xx_nomee) & CStr(r!xx_pose)))
+            ' The list of a row opens on the row's own column.
+            frm.grExport.CurrentCell = frm.grExport.Rows(1).Cells("xx_nomee")
+            frm.grExport.BeginEdit(True)
+            Assert.Equal("Quantità", frm.grExport.EditingControl.Text)
+            ScegliColonna(frm.grExport, "xx_nomee", "Articolo")
             LasciaRiga(frm.grExport)
             Assert.Contains("già stata configurata", amb.App.Errori.Single)
-            Assert.Equal(2, frm.grExport.CurrentCell.RowIndex)
+            Assert.Equal(4, frm.grExport.CurrentCell.RowIndex)
         End Using
     End Sub
 

@@ -27,12 +27,14 @@ Public Class FRMMGTERM_FTest
             frmT.opCodartBarcodeCodarfo.Checked = True
             frmT.cmdAggiorna.PerformClick()
             frmT.Close()
+            amb.Menu.SaveSettingBus("BSVEBOLL", "Terminale", ".", "Export01", "0||0|exp.txt|0|0|S|;|0|1|1|0|1|1|0|0|art-1-0-1", " ", "...", "...", "...")
 
             Dim frm As FRMMGTERM_F = Apri(amb)
             Assert.Equal("A", frm.cbCampi.SelectedValue)
             Assert.Equal("/tmp/term.txt", frm.edNomeFile.Text)
             Assert.Equal("11", frm.edDescrDa.Text)
             Assert.True(frm.opFixed.Checked)
+            Assert.False(frm.ckRimuoviVbcrlf.Checked)
             frm.cbCampi.SelectedValue = "D"
             frm.cmdOk.PerformClick()
             Ambiente.Attendi()
@@ -95,11 +97,11 @@ Public Class FRMMGTERM_FTest
         Using amb As New Ambiente
             Dim frm As FRMMGTERM_F = Apri(amb)
             frm.tcImport.SelectedTabPageIndex = 1
-            FRMMGTERMTest.ScegliColonna(frm.grExport, "xx_nomee", "art")
+            FRMMGTERMTest.ScegliColonna(frm.grExport, "xx_nomee", "Articolo")
             Assert.Equal(1, frm.grvExport.NTSGetCurrentDataRow()!xx_pose)
-            FRMMGTERMTest.ScegliColonna(frm.grExport, "xx_nomee", "qta")
+            FRMMGTERMTest.ScegliColonna(frm.grExport, "xx_nomee", "Quantità")
             Assert.Equal(2, frm.grvExport.NTSGetCurrentDataRow()!xx_pose)
-            FRMMGTERMTest.ScegliColonna(frm.grExport, "xx_nomee", "art")
+            FRMMGTERMTest.ScegliColonna(frm.grExport, "xx_nomee", "Articolo")
             FRMMGTERMTest.LasciaRiga(frm.grExport)
             Assert.Contains("già stata configurata", amb.App.Errori.Single)
             Assert.Equal(2, frm.grExport.CurrentCell.RowIndex)
@@ -108,11 +110,11 @@ Public Class FRMMGTERM_FTest
 
             ' In the import grid any number of rows may be left "(Nessuno)".
             frm.tcImport.SelectedTabPageIndex = 2
-            FRMMGTERMTest.ScegliColonna(frm.grImport, "xx_nomei", "   ")
-            FRMMGTERMTest.ScegliColonna(frm.grImport, "xx_nomei", "   ")
+            FRMMGTERMTest.ScegliColonna(frm.grImport, "xx_nomei", "(Nessuno)")
+            FRMMGTERMTest.ScegliColonna(frm.grImport, "xx_nomei", "(Nessuno)")
             Assert.Equal(2, frm.grvImport.NTSGetCurrentDataRow()!xx_posi)
-            FRMMGTERMTest.ScegliColonna(frm.grImport, "xx_nomei", "art")
-            FRMMGTERMTest.ScegliColonna(frm.grImport, "xx_nomei", "art")
+            FRMMGTERMTest.ScegliColonna(frm.grImport, "xx_nomei", "Articolo")
+            FRMMGTERMTest.ScegliColonna(frm.grImport, "xx_nomei", "Articolo")
             FRMMGTERMTest.LasciaRiga(frm.grImport)
             Assert.Equal(2, amb.App.Errori.Count)
             Assert.Equal(3, frm.grImport.CurrentCell.RowIndex)
