@@ -337,7 +337,9 @@ Namespace XtraGrid.Views.Grid
         Private Sub Grid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
             Dim cb As ComboBox = TryCast(e.Control, ComboBox)
             If cb Is Nothing OrElse cb.ValueMember = "" Then Return
-            If IsDBNull(oGrid.CurrentCell.Value) OrElse oGrid.CurrentCell.Value Is Nothing Then cb.SelectedIndex = -1 Else cb.SelectedValue = oGrid.CurrentCell.Value
+            Dim dr As DataRow = GetDataRow(oGrid.CurrentCell.RowIndex)
+            Dim strField As String = oGrid.Columns(oGrid.CurrentCell.ColumnIndex).DataPropertyName
+            If dr Is Nothing OrElse Not dr.Table.Columns.Contains(strField) OrElse IsDBNull(dr(strField)) Then cb.SelectedIndex = -1 Else cb.SelectedValue = dr(strField)
         End Sub
 
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)

@@ -183,9 +183,9 @@ Public Class FRMMGTERMTest
             ScegliColonna(frm.grExport, "xx_nomee", "Colli")
             Assert.Equal({"art1", "qta2", "des3", "col4"}, frm.oCleDocu.dttExport.Select("", "xx_pose").Select(Function(r) CStr(r!xx_nomee) & CStr(r!xx_pose)))
             ' The list of a row opens on the row's own column.
-            frm.grExport.CurrentCell = frm.grExport.Rows(1).Cells("xx_nomee")
+            frm.grExport.CurrentCell = frm.grExport.Rows(2).Cells("xx_nomee")
             frm.grExport.BeginEdit(True)
-            Assert.Equal("Quantità", frm.grExport.EditingControl.Text)
+            Assert.Equal("Descrizione", frm.grExport.EditingControl.Text)
             ScegliColonna(frm.grExport, "xx_nomee", "Articolo")
             LasciaRiga(frm.grExport)
             Assert.Contains("già stata configurata", amb.App.Errori.Single)
