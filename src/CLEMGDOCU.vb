@@ -580,6 +580,9 @@ Public Class CLEMGDOCU
                 End If
                 If bLottoUnivoco AndAlso NTSCInt(dr!ar_maxlotto) <> 0 AndAlso dtt.Select("ar_codart = " & CStrSQL(dr!ar_codart) & " AND ar_maxlotto = " & NTSCInt(dr!ar_maxlotto)).Length > 1 Then
                     ThrowRemoteEvent("E", "Articolo '" & NTSCStr(dr!ar_codart) & "': il lotto '" & NTSCStr(dr!xx_lottox) & "' è già indicato su un'altra riga.")
+                    ' The row gets its stored lot back, so the next save does not look the refused one up again.
+                    dr!ar_maxlotto = dr("ar_maxlotto", DataRowVersion.Original)
+                    dr!xx_lottox = dr("xx_lottox", DataRowVersion.Original)
                     Return False
                 End If
             Next

@@ -194,6 +194,12 @@ Public Class FRMDBLOMATest
             frm.grLoma.CurrentCell = frm.grLoma.Rows(1).Cells("ar_desint")
             Assert.Equal("Articolo 'LOT1': il lotto 'L-B' è già indicato su un'altra riga.", amb.App.Errori.Last)
             Assert.Equal({"1|LOT1|6|1|", "2|MATR1|1|0|", "3|NOR1|2|0|", "4|LOT1|4|2|"}, Salvate(amb))
+            ' The refused lot leaves the row with its stored lot, and another lot is then taken.
+            Assert.Equal("L-A", Colonna(frm, "xx_lottox")(0))
+            frm.grLoma.CurrentCell = frm.grLoma.Rows(0).Cells("xx_lottox")
+            frm.grLoma.CurrentCell.Value = "L-C"
+            frm.grLoma.CurrentCell = frm.grLoma.Rows(1).Cells("ar_desint")
+            Assert.Equal("1|LOT1|6|3|", Salvate(amb)(0))
         End Using
     End Sub
 
