@@ -125,7 +125,9 @@ Public Class NTSGridColumn
             colText.DefaultCellStyle.Format = strFormat
             colText.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         End If
-        If nMaxLen > 0 AndAlso TypeOf colText Is DataGridViewTextBoxColumn Then CType(colText, DataGridViewTextBoxColumn).MaxInputLength = nMaxLen
+        ' The greatest length goes on the cell template: under Mono the column's MaxInputLength
+        ' never reaches the cells' editor.
+        If nMaxLen > 0 AndAlso TypeOf colText.CellTemplate Is DataGridViewTextBoxCell Then CType(colText.CellTemplate, DataGridViewTextBoxCell).MaxInputLength = nMaxLen
         Return colText
     End Function
 

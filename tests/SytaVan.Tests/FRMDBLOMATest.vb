@@ -36,6 +36,19 @@ Public Class FRMDBLOMATest
         Return amb.Sql("SELECT ar_codvar2, ar_codart, ar_scomin, ar_maxlotto, ar_desint FROM ttartico WHERE instid = 1 ORDER BY ar_codvar2").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))).ToArray
     End Function
 
+    ' Types strTesto into the lot cell of row 1 as the keyboard does (one WM_CHAR a character);
+    ' gives back what the cell's editor took.
+    Private Function Digita(ByVal frm As FRMDBLOMA, ByVal strTesto As String) As String
+        frm.grLoma.CurrentCell = frm.grLoma.Rows(0).Cells("xx_lottox")
+        frm.grLoma.BeginEdit(True)
+        Dim ctl As Control = frm.grLoma.EditingControl
+        For Each c As Char In strTesto
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {Message.Create(ctl.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+        Digita = ctl.Text
+        frm.grLoma.CancelEdit()
+    End Function
+
     Private Function Chiusa(ByVal frm As Form) As Boolean
         Ambiente.Attendi()
         Return frm.IsDisposed OrElse Not frm.Visible
@@ -58,11 +71,10 @@ Public Class FRMDBLOMATest
             Assert.False(frm.grLoma.Rows(0).Cells("xx_lottox").ReadOnly)
             Assert.True(frm.grLoma.Rows(0).Cells("ar_desint").ReadOnly)
 
-            Assert.Equal(9, CType(frm.grLoma.Columns("xx_lottox"), DataGridViewTextBoxColumn).MaxInputLength)
+            Assert.Equal("ABCDEFGHI", Digita(frm, "ABCDEFGHIJKL"))
 
             Execute(amb.Menu.oCleComm, "INSERT INTO anaditac VALUES ('01','S')")
             frm = Apri(amb, True)
-            Assert.Equal(50, CType(frm.grLoma.Columns("xx_lottox"), DataGridViewTextBoxColumn).MaxInputLength)
             Assert.Equal("Modifica scarichi", frm.Text)
             Assert.False(frm.cmdLotti.Visible OrElse frm.cmdMatricole.Visible OrElse frm.cmdSpezzaLotto.Visible)
             Assert.True(frm.cmdZoom.Visible)
@@ -70,6 +82,7 @@ Public Class FRMDBLOMATest
             Assert.False(frm.grLoma.Columns("ar_scomin").ReadOnly OrElse frm.grLoma.Columns("ar_codart").ReadOnly)
 
             frm = Apri(amb, False, "BSDBAVE2")
+            Assert.Equal("ABCDEFGHIJKL", Digita(frm, "ABCDEFGHIJKL"))
             Assert.False(frm.cmdLotti.Visible OrElse frm.cmdMatricole.Visible OrElse frm.cmdSpezzaLotto.Visible)
             Assert.Empty(amb.App.Errori)
         End Using
