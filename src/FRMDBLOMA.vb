@@ -325,7 +325,10 @@ Partial Public Class FRMDBLOMA
                         oListener = NTSNewFormModal("FRMMGHLLO")
                         oListener.Init(oMenu, oListenerPar, DittaCorrente, Nothing)
                         oListener.InitEntity(oCleDocu)
+                        ' While the picker has the entity, its messages show in the picker only.
+                        RemoveHandler oCleDocu.RemoteEvent, AddressOf GestisciEventiEntity
                         oListener.ShowDialog()
+                        AddHandler oCleDocu.RemoteEvent, AddressOf GestisciEventiEntity
 
                         If oCleDocu.strCodart <> "" Then grvLoma.NTSGetCurrentDataRow().Item("ar_codart") = oCleDocu.strCodart
 
@@ -385,7 +388,10 @@ Partial Public Class FRMDBLOMA
                 oListener.dQtaTot = CLN__STD.NTSCDec(grvLoma.NTSGetCurrentDataRow().Item("ar_scomin"))
                 oListener.Init(oMenu, oListenerPar, DittaCorrente, Nothing)
                 oListener.InitEntity(oCleDocu)
+                ' While the picker has the entity, its messages show in the picker only.
+                RemoveHandler oCleDocu.RemoteEvent, AddressOf GestisciEventiEntity
                 oListener.ShowDialog()
+                AddHandler oCleDocu.RemoteEvent, AddressOf GestisciEventiEntity
 
                 ' Nothing is written when no lot was chosen, the quantity is zero or the lookup
                 ' returned no rows.

@@ -223,6 +223,8 @@ Public Class FRMMGHLLO
         Try
             dcHllo.Dispose()
             dsHllo.Dispose()
+            ' The handler leaves the entity, which may be the caller's (InitEntity).
+            RemoveHandler oCleDocu.RemoteEvent, AddressOf GestisciEventiEntity
         Catch
         End Try
     End Sub

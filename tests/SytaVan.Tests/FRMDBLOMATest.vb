@@ -126,6 +126,27 @@ Public Class FRMDBLOMATest
     End Sub
 
     <Fact>
+    Public Sub Lotti_MessaggiDellEntityUnaVolta()
+        Using amb As New Ambiente
+            Dati(amb)
+            Execute(amb.Menu.oCleComm, "UPDATE analotti SET alo_dtscad = '2020-01-31'")
+            Dim frm As FRMDBLOMA = Apri(amb)
+            Ambiente.AllaFinestra(Of FRMMGHLLO)(Sub(f)
+                                                    f.cmdAssegnaLotti.PerformClick()
+                                                    f.cmdAnnulla.PerformClick()
+                                                End Sub)
+            frm.cmdLotti.PerformClick()
+            frm.grLoma.CurrentCell = frm.grLoma.Rows(0).Cells("xx_lottox")
+            frm.grLoma.CurrentCell.Value = "ZZ-9"
+            frm.grLoma.CurrentCell = frm.grLoma.Rows(1).Cells("ar_desint")
+            ' Once in the picker, once in the form.
+            Assert.Equal(2, amb.App.Errori.Count)
+            Assert.StartsWith("Nessun lotto con disponibilità netta e non scaduto", amb.App.Errori(0))
+            Assert.Equal("Articolo 'LOT1': il lotto 'ZZ-9' non esiste.", amb.App.Errori(1))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DividiLotto_PerLaQuantitaIndicata()
         Using amb As New Ambiente
             Dim frm As FRMDBLOMA = Apri(amb)
