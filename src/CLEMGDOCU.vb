@@ -712,14 +712,15 @@ Public Class CLEMGDOCU
     ' dQuant > 0 goes to the quantity to ship of the article's order rows, preferred orders and
     ' earliest deliveries first, each up to its residual (the excess goes to the first of them
     ' with bBarcodeDerogaQta, else to the article's row without order). dQuant < 0 is taken from
-    ' the rows that have a quantity, the row without order first, never below 0. Gives back the
-    ' last row touched, Nothing when none.
+    ' the rows that have a quantity, the row without order first, then the order rows in the
+    ' reverse of the order they are filled in, never below 0. Gives back the last row touched,
+    ' Nothing when none.
     Private Function HlbcMovimenta(ByVal strCodart As String, ByVal nFase As Integer, ByVal dQuant As Decimal) As DataRow
         Dim dtt As DataTable = dsHlbc.Tables("SELDOC")
         Dim strArt As String = "mo_codart = " & CStrSQL(strCodart) & " AND mo_fase = " & nFase
         Dim drRet As DataRow = Nothing
         If dQuant < 0 Then
-            For Each dr As DataRow In dtt.Select(strArt & " AND xx_quadaeva > 0", "mo_numord, xx_prefer, mo_datcons DESC")
+            For Each dr As DataRow In dtt.Select(strArt & " AND xx_quadaeva > 0 AND mo_numord = 0").Concat(dtt.Select(strArt & " AND xx_quadaeva > 0 AND mo_numord <> 0", "xx_prefer DESC, mo_datcons").Reverse)
                 Dim dMeno As Decimal = Math.Min(-dQuant, NTSCDec(dr!xx_quadaeva))
                 dr!xx_quadaeva = NTSCDec(dr!xx_quadaeva) - dMeno
                 dQuant += dMeno

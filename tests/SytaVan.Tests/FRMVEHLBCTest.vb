@@ -91,6 +91,24 @@ Public Class FRMVEHLBCTest
     End Sub
 
     <Fact>
+    Public Sub Cancellazione_TogliePrimaDallaRigaSenzaOrdinePoiDallUltimaRiempita()
+        Using amb As New Ambiente
+            Dati(amb)
+            Dim frm As FRMVEHLBC = Apri(amb)
+            frm.cmdStart.PerformClick()
+            ' ART1: order 1 takes 10, order 2 takes 4, the 15th read goes to a row without order.
+            For n As Integer = 1 To 15
+                Leggi(frm, "8001")
+            Next
+            Leggi(frm, "XCANCX")
+            Leggi(frm, "8001")
+            Assert.Equal({10D, 4D, 0D}, {CDec(Riga(frm, 0)!xx_quadaeva), CDec(Riga(frm, 2)!xx_quadaeva), CDec(Riga(frm, 3)!xx_quadaeva)})
+            Leggi(frm, "8001")
+            Assert.Equal({10D, 3D}, {CDec(Riga(frm, 0)!xx_quadaeva), CDec(Riga(frm, 2)!xx_quadaeva)})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Lettura_QuantitaDelBarcodeEDerogaAlResiduo()
         Using amb As New Ambiente
             Dati(amb)
