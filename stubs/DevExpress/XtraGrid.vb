@@ -345,12 +345,10 @@ Namespace XtraGrid.Views.Grid
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
             If e.RowIndex < 0 Then Return
             ' A list shows the description of its code.
-            Dim colCmb As DataGridViewComboBoxColumn = TryCast(oGrid.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
-            If colCmb IsNot Nothing AndAlso TypeOf colCmb.DataSource Is DataTable AndAlso colCmb.DisplayMember <> "" Then
-                For Each drCod As DataRow In CType(colCmb.DataSource, DataTable).Select(colCmb.ValueMember & " = '" & Convert.ToString(e.Value).Replace("'", "''") & "'")
-                    e.Value = drCod(colCmb.DisplayMember)
-                    e.FormattingApplied = True
-                Next
+            Dim oDescr As Object = VoceLista(e.ColumnIndex, e.Value, False)
+            If oDescr IsNot Nothing Then
+                e.Value = oDescr
+                e.FormattingApplied = True
             End If
             OnRowStyle(GetDataRow(e.RowIndex), e.CellStyle)
             If Not OptionsSelection.EnableAppearanceFocusedRow Then
@@ -358,6 +356,15 @@ Namespace XtraGrid.Views.Grid
                 e.CellStyle.SelectionForeColor = e.CellStyle.ForeColor
             End If
         End Sub
+
+        ' Looks value up in the list of grid column nCol: a code gives its description, with
+        ' bDescrizione a description gives its code; Nothing when there is no list or no such entry.
+        Private Function VoceLista(ByVal nCol As Integer, ByVal value As Object, ByVal bDescrizione As Boolean) As Object
+            Dim colCmb As DataGridViewComboBoxColumn = TryCast(oGrid.Columns(nCol), DataGridViewComboBoxColumn)
+            If colCmb Is Nothing OrElse Not TypeOf colCmb.DataSource Is DataTable OrElse colCmb.DisplayMember = "" Then Return Nothing
+            Dim drVoce As DataRow = CType(colCmb.DataSource, DataTable).Select(If(bDescrizione, colCmb.DisplayMember, colCmb.ValueMember) & " = '" & Convert.ToString(value).Replace("'", "''") & "'").LastOrDefault
+            Return If(drVoce Is Nothing, Nothing, drVoce(If(bDescrizione, colCmb.ValueMember, colCmb.DisplayMember)))
+        End Function
 
         ' The table whose rows are shown.
         Public ReadOnly Property DataTable As DataTable
@@ -550,12 +557,8 @@ Namespace XtraGrid.Views.Grid
             If dtt Is Nothing OrElse strField = "" OrElse Not dtt.Columns.Contains(strField) Then Return
             Dim value As Object = r.Cells(e.ColumnIndex).Value
             ' A list gives back the description chosen: the row stores its code.
-            Dim colCmb As DataGridViewComboBoxColumn = TryCast(oGrid.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
-            If colCmb IsNot Nothing AndAlso TypeOf colCmb.DataSource Is DataTable AndAlso colCmb.DisplayMember <> "" Then
-                For Each drCod As DataRow In CType(colCmb.DataSource, DataTable).Select(colCmb.DisplayMember & " = '" & Convert.ToString(value).Replace("'", "''") & "'")
-                    value = drCod(colCmb.ValueMember)
-                Next
-            End If
+            Dim oCod As Object = VoceLista(e.ColumnIndex, value, True)
+            If oCod IsNot Nothing Then value = oCod
             ' A check box with its own values stores them.
             Dim colChk As DataGridViewCheckBoxColumn = TryCast(oGrid.Columns(e.ColumnIndex), DataGridViewCheckBoxColumn)
             If colChk IsNot Nothing AndAlso colChk.TrueValue IsNot Nothing AndAlso TypeOf value Is Boolean Then value = If(CBool(value), colChk.TrueValue, colChk.FalseValue)
