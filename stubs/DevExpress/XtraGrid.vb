@@ -603,7 +603,8 @@ Namespace XtraGrid.Views.Grid
             Return Convert.ChangeType(Decimal.Parse(strVal, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture), tp)
         End Function
 
-        ' A changed row is checked before another row takes the focus; a refusal keeps it.
+        ' A changed row is checked before another row takes the focus; a refusal keeps it, and gives
+        ' the keyboard back to the grid once the refusal's message box is closed.
         Private Function ValidateChangedRow() As Boolean
             If oRowChanged Is Nothing OrElse oRowChanged.Index < 0 Then Return True
             Dim args As New RowAllowEventArgs(oRowChanged.Index)
@@ -613,7 +614,7 @@ Namespace XtraGrid.Views.Grid
             Finally
                 nValidatingRow = -1
             End Try
-            If args.Allow Then oRowChanged = Nothing
+            If args.Allow Then oRowChanged = Nothing Else oGrid.BeginInvoke(New Func(Of Boolean)(AddressOf oGrid.Focus))
             Return args.Allow
         End Function
 

@@ -21,8 +21,18 @@ Public Class TestApp
         MyBase.New("01", strDir)
     End Sub
 
+    ' With Modali an error box is modal, as on the screen: it holds the focus until it is closed
+    ' (with OK, 300 ms later).
+    Public Modali As Boolean
+
     Public Overrides Sub MsgBoxErr(ByVal strMsg As String)
         Errori.Add(strMsg)
+        If Not Modali Then Return
+        Using frm As New Form, tmr As New Timer With {.Interval = 300}
+            AddHandler tmr.Tick, Sub() frm.Close()
+            AddHandler frm.Shown, Sub() tmr.Start()
+            frm.ShowDialog()
+        End Using
     End Sub
 
     Public Overrides Sub MsgBoxInfo(ByVal strMsg As String)

@@ -146,6 +146,49 @@ Public Class FRMDBLOMATest
         End Using
     End Sub
 
+    ' A click on a cell as the screen hands it on (button down and up).
+    Private Shared Sub Clic(ByVal gr As DataGridView, ByVal nRiga As Integer, ByVal strCol As String)
+        Dim rc As Rectangle = gr.GetCellDisplayRectangle(gr.Columns(strCol).Index, nRiga, False)
+        For Each nMsg As Integer In {&H201, &H202}
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(gr, {Message.Create(gr.Handle, nMsg, New IntPtr(If(nMsg = &H201, 1, 0)), New IntPtr((rc.Top + 5) << 16 Or (rc.Left + 5)))})
+        Next
+        Ambiente.Attendi()
+    End Sub
+
+    ' Keys typed as the screen hands them on: each one to the control that holds the focus, if any.
+    Private Shared Sub Tasti(ByVal strTesto As String)
+        For Each c As Char In strTesto
+            Dim ctl As Control = Control.FromHandle(CType(GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing), IntPtr))
+            If ctl Is Nothing Then Continue For
+            For Each m As Message In {Message.Create(ctl.Handle, &H100, New IntPtr(AscW(Char.ToUpper(c))), IntPtr.Zero), Message.Create(ctl.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)}
+                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {m})
+            Next
+        Next
+    End Sub
+
+    ' With LottoUnivoco, a lot already on row 1 is refused on leaving row 4 (by a click on a cell
+    ' that takes no typing); after the message box the row takes the keys again, and the lot
+    ' typed next is saved when the row is left.
+    <Fact>
+    Public Sub Lotti_DopoUnRifiutoLaRigaPrendeDiNuovoITasti()
+        Using amb As New Ambiente
+            Dati(amb)
+            Execute(amb.Menu.oCleComm, "UPDATE ttartico SET ar_maxlotto = 1 WHERE ar_codvar2 = '1'; INSERT INTO ttartico (codditt, instid, ar_codvar2, ar_codart, ar_scomin, ar_inesaur, ar_ripriord, ar_codvar1, ar_sublotto) VALUES ('01',1,'4','LOT1',1,'S','N','1',1)")
+            amb.Menu.SaveSettingBus("OPZIONI", ".", ".", "LottoUnivoco", "-1", "", "", "", "")
+            Dim frm As FRMDBLOMA = Apri(amb)
+            amb.App.Modali = True
+            Clic(frm.grLoma, 3, "xx_lottox")
+            Tasti("L-A")
+            Clic(frm.grLoma, 0, "ar_codart")
+            Assert.Equal("Articolo 'LOT1': il lotto 'L-A' è già indicato su un'altra riga.", amb.App.Errori.Single)
+            Clic(frm.grLoma, 3, "xx_lottox")
+            Tasti("L-B")
+            Clic(frm.grLoma, 0, "ar_codart")
+            Assert.Single(amb.App.Errori)
+            Assert.Equal("4|LOT1|1|2|", Salvate(amb)(3))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DividiLotto_PerLaQuantitaIndicata()
         Using amb As New Ambiente
