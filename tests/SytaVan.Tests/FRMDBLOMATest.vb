@@ -36,6 +36,11 @@ Public Class FRMDBLOMATest
         Return amb.Sql("SELECT ar_codvar2, ar_codart, ar_scomin, ar_maxlotto, ar_desint FROM ttartico WHERE instid = 1 ORDER BY ar_codvar2").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))).ToArray
     End Function
 
+    ' A window message to ctl, as the message loop hands it on.
+    Private Shared Sub Messaggio(ByVal ctl As Control, ByVal nMsg As Integer, ByVal nW As Integer, ByVal nL As Integer)
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {Message.Create(ctl.Handle, nMsg, New IntPtr(nW), New IntPtr(nL))})
+    End Sub
+
     ' Types strTesto into the lot cell of row 1 as the keyboard does (one WM_CHAR a character);
     ' gives back what the cell's editor took.
     Private Function Digita(ByVal frm As FRMDBLOMA, ByVal strTesto As String) As String
@@ -43,7 +48,7 @@ Public Class FRMDBLOMATest
         frm.grLoma.BeginEdit(True)
         Dim ctl As Control = frm.grLoma.EditingControl
         For Each c As Char In strTesto
-            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {Message.Create(ctl.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+            Messaggio(ctl, &H102, AscW(c), 0)
         Next
         Digita = ctl.Text
         frm.grLoma.CancelEdit()
@@ -150,7 +155,7 @@ Public Class FRMDBLOMATest
     Private Shared Sub Clic(ByVal gr As DataGridView, ByVal nRiga As Integer, ByVal strCol As String)
         Dim rc As Rectangle = gr.GetCellDisplayRectangle(gr.Columns(strCol).Index, nRiga, False)
         For Each nMsg As Integer In {&H201, &H202}
-            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(gr, {Message.Create(gr.Handle, nMsg, New IntPtr(If(nMsg = &H201, 1, 0)), New IntPtr((rc.Top + 5) << 16 Or (rc.Left + 5)))})
+            Messaggio(gr, nMsg, If(nMsg = &H201, 1, 0), (rc.Top + 5) << 16 Or (rc.Left + 5))
         Next
         Ambiente.Attendi()
     End Sub
@@ -160,9 +165,8 @@ Public Class FRMDBLOMATest
         For Each c As Char In strTesto
             Dim ctl As Control = Control.FromHandle(CType(GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing), IntPtr))
             If ctl Is Nothing Then Continue For
-            For Each m As Message In {Message.Create(ctl.Handle, &H100, New IntPtr(AscW(Char.ToUpper(c))), IntPtr.Zero), Message.Create(ctl.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)}
-                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {m})
-            Next
+            Messaggio(ctl, &H100, AscW(Char.ToUpper(c)), 0)
+            Messaggio(ctl, &H102, AscW(c), 0)
         Next
     End Sub
 
