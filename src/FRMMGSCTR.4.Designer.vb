@@ -70,7 +70,7 @@ Partial Class FRMMGSCTR
         '
         'edEt_proppi
         '
-        Me.edEt_proppi.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edEt_proppi.Cursor = System.Windows.Forms.Cursors.Default
         Me.edEt_proppi.Location = New System.Drawing.Point(442, 168)
         Me.edEt_proppi.Name = "edEt_proppi"
         Me.edEt_proppi.NTSDbField = ""
@@ -130,7 +130,7 @@ Partial Class FRMMGSCTR
         '
         'edEt_propcf
         '
-        Me.edEt_propcf.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edEt_propcf.Cursor = System.Windows.Forms.Cursors.Default
         Me.edEt_propcf.Location = New System.Drawing.Point(115, 168)
         Me.edEt_propcf.Name = "edEt_propcf"
         Me.edEt_propcf.NTSDbField = ""
@@ -662,7 +662,7 @@ Partial Class FRMMGSCTR
         '
         'edEt_lcprov
         '
-        Me.edEt_lcprov.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edEt_lcprov.Cursor = System.Windows.Forms.Cursors.Default
         Me.edEt_lcprov.Location = New System.Drawing.Point(263, 180)
         Me.edEt_lcprov.Name = "edEt_lcprov"
         Me.edEt_lcprov.NTSDbField = ""
