@@ -163,7 +163,7 @@ Partial Class FRMMGSCTR
     '
     'edEt_quant
     '
-    Me.edEt_quant.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+    Me.edEt_quant.Cursor = System.Windows.Forms.Cursors.Default
     Me.edEt_quant.Location = New System.Drawing.Point(115, 76)
     Me.edEt_quant.Name = "edEt_quant"
     Me.edEt_quant.NTSDbField = ""
