@@ -111,7 +111,7 @@ Partial Public Class FRMMGSCTR
 
       ' Bindings are detached only when the single sheet is a newly added row. A sheet that was
       ' loaded keeps its bindings while it is restored.
-      If dsSctr.Tables("SCHETRASP").Rows.Count = 1 And dsSctr.Tables("SCHETRASP").Rows(0).RowState = DataRowState.Added Then
+      If dsSctr.Tables("SCHETRASP").Rows.Count = 1 AndAlso dsSctr.Tables("SCHETRASP").Rows(0).RowState = DataRowState.Added Then
         bWasItAlone = True
         NTSFormClearDataBinding(Me)
       End If

@@ -114,6 +114,8 @@ Public Class FRMMGSCTRTest
             Assert.Equal(0, Scheda(amb).Rows.Count)
             Assert.False(frm.tsSctr.Visible)
             Assert.Equal(0, frm.dsSctr.Tables("SCHETRASP").Rows.Count)
+            frm.tlbRipristina.PerformClick()
+            Assert.Empty(amb.App.Errori)
 
             frm.tlbNuovo.PerformClick()
             Assert.True(frm.tsSctr.Visible)
