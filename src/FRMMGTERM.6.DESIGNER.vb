@@ -293,7 +293,7 @@ Partial Class FRMMGTERM
       '
       'opFixedE
       '
-      Me.opFixedE.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+      Me.opFixedE.Cursor = System.Windows.Forms.Cursors.Default
       Me.opFixedE.EditValue = True
       Me.opFixedE.Location = New System.Drawing.Point(5, 23)
       Me.opFixedE.Name = "opFixedE"
