@@ -23,7 +23,7 @@ Partial Public Class FRMMGTERM_F
 		'
 		'edDesintDa
 		'
-		Me.edDesintDa.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+		Me.edDesintDa.Cursor = System.Windows.Forms.Cursors.Default
 		Me.edDesintDa.EditValue = "1"
 		Me.edDesintDa.Location = New System.Drawing.Point(278, 82)
 		Me.edDesintDa.Name = "edDesintDa"
