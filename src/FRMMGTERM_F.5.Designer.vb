@@ -88,7 +88,7 @@ Partial Class FRMMGTERM_F
 		Me.edPosQua.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.edPosQua.Size = New System.Drawing.Size(37, 20)
 		Me.edPosQua.TabIndex = 14
-		Me.edPosDescr.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+		Me.edPosDescr.Cursor = System.Windows.Forms.Cursors.Default
 		Me.edPosDescr.EditValue = "1"
 		Me.edPosDescr.Enabled = False
 		Me.edPosDescr.Location = New System.Drawing.Point(210, 62)
