@@ -179,7 +179,7 @@ Partial Class FRMMGTERM_F
         '
         'edSepFieldI
         '
-        Me.edSepFieldI.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edSepFieldI.Cursor = System.Windows.Forms.Cursors.Default
         Me.edSepFieldI.EditValue = ";"
         Me.edSepFieldI.Enabled = False
         Me.edSepFieldI.Location = New System.Drawing.Point(124, 39)
@@ -250,7 +250,7 @@ Partial Class FRMMGTERM_F
         '
         'ckScontiI
         '
-        Me.ckScontiI.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.ckScontiI.Cursor = System.Windows.Forms.Cursors.Default
         Me.ckScontiI.Location = New System.Drawing.Point(277, 124)
         Me.ckScontiI.Name = "ckScontiI"
         Me.ckScontiI.NTSCheckValue = "S"
