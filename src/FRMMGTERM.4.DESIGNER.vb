@@ -366,7 +366,7 @@ Partial Class FRMMGTERM
         '
         'edSc6A
         '
-        Me.edSc6A.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edSc6A.Cursor = System.Windows.Forms.Cursors.Default
         Me.edSc6A.EditValue = "9999"
         Me.edSc6A.Enabled = False
         Me.edSc6A.Location = New System.Drawing.Point(346, 311)
@@ -584,7 +584,7 @@ Partial Class FRMMGTERM
         '
         'edPosSc5
         '
-        Me.edPosSc5.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edPosSc5.Cursor = System.Windows.Forms.Cursors.Default
         Me.edPosSc5.EditValue = "1"
         Me.edPosSc5.Enabled = False
         Me.edPosSc5.Location = New System.Drawing.Point(210, 289)

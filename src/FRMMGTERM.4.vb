@@ -112,7 +112,7 @@ Partial Public Class FRMMGTERM
         '
         'edDecSepI
         '
-        Me.edDecSepI.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edDecSepI.Cursor = System.Windows.Forms.Cursors.Default
         Me.edDecSepI.EditValue = ","
         Me.edDecSepI.Location = New System.Drawing.Point(118, 73)
         Me.edDecSepI.Name = "edDecSepI"
@@ -143,7 +143,7 @@ Partial Public Class FRMMGTERM
         '
         'edSepFieldI
         '
-        Me.edSepFieldI.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edSepFieldI.Cursor = System.Windows.Forms.Cursors.Default
         Me.edSepFieldI.EditValue = ";"
         Me.edSepFieldI.Enabled = False
         Me.edSepFieldI.Location = New System.Drawing.Point(118, 47)
