@@ -279,7 +279,7 @@ Public Class FRMMGHLLO
                 ' dttRkOut for the caller.
                 oCleDocu.lHlloLotto = NTSCInt(dttRkOut.Rows(0)("xx_lotto"))
                 oCleDocu.strHlloUbicaz = NTSCStr(dttRkOut.Rows(0)("xx_ubicaz"))
-                oCleDocu.dHlloQuant = ArrDbl(NTSCDec(dttRkOut.Rows(0)("xx_dispnetta")), 3)
+                oCleDocu.dHlloQuant = ArrDbl(NTSCDec(dttRkOut.Rows(0)("xx_qtaeva")), 3)
                 oCleDocu.nHlloTipoGestArt = oCleDocu.nTipoGestArticolo
             End If
 

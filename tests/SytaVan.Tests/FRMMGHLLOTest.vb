@@ -81,24 +81,25 @@ Public Class FRMMGHLLOTest
             Scrivi(frm, 0, "11")
             Assert.Contains("maggiore di 10.000", amb.App.Errori.Single)
             Assert.Equal(0D, frm.grvHllo.NTSGetCurrentDataRow!xx_qtaeva)
-            Scrivi(frm, 0, "4")
+            Scrivi(frm, 0, "3")
             Scrivi(frm, 1, "5")
             frm.cmdConferma.PerformClick()
-            Assert.Contains("(9.000) deve essere uguale alla quantità consumata (10.000)", amb.App.Errori.Last)
+            Assert.Contains("(8.000) deve essere uguale alla quantità consumata (10.000)", amb.App.Errori.Last)
             Assert.False(Chiusa(frm))
 
             ' The last quantity is still in the cell's editor when Conferma is pressed.
             frm.grHllo.Focus()
             frm.grHllo.CurrentCell = frm.grHllo.Rows(1).Cells("xx_qtaeva")
             frm.grHllo.BeginEdit(True)
-            frm.grHllo.EditingControl.Text = "6"
+            frm.grHllo.EditingControl.Text = "7"
             frm.cmdConferma.PerformClick()
             Assert.True(Chiusa(frm))
             Assert.Equal(2, amb.App.Errori.Count)
             Assert.Equal({1, 2}, frm.dttRkOut.Rows.Cast(Of DataRow).Select(Function(r) CInt(r!xx_lotto)))
-            Assert.Equal({4D, 6D}, frm.dttRkOut.Rows.Cast(Of DataRow).Select(Function(r) CDec(r!xx_qtaeva)))
+            Assert.Equal({3D, 7D}, frm.dttRkOut.Rows.Cast(Of DataRow).Select(Function(r) CDec(r!xx_qtaeva)))
             Assert.Equal(1, frm.oCleDocu.lHlloLotto)
-            Assert.Equal(4D, frm.oCleDocu.dHlloQuant)
+            ' The quantity assigned to lot 1, not its net availability (4).
+            Assert.Equal(3D, frm.oCleDocu.dHlloQuant)
             Assert.Equal(1, frm.oCleDocu.nHlloTipoGestArt)
             Assert.False(frm.oCleDocu.bHlloAnnullato)
         End Using
